@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.String
 Imports System.Data
 Imports System.Data.OleDb
 Public Class frLoadseqfile
