@@ -5,7 +5,7 @@ Module Module1
 
     Function Init()
         strConn = "Provider=Microsoft.Jet.OLEDB.4.0;" & _
-            "Data Source=C:\Privira\Strainbook\strainbook.mdb"
+            "Data Source=" & If(Environment.GetEnvironmentVariable("STRAINBOOK_DB"), "C:\Privira\Strainbook\strainbook.mdb")
     End Function
 
     Function OpenConn()

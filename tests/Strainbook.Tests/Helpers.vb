@@ -1,0 +1,92 @@
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Each test gets its own database made from the shipped schema, reads the tables back, drives the
+''' forms' grids as a click would, answers message boxes from a timer, and closes its windows after.
+''' </summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Protected ReadOnly DbPath As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".db")
+    ''' <summary>The text of each message box answered, in order.</summary>
+    Protected ReadOnly Messages As New List(Of String)
+    Private ReadOnly Answers As New Queue(Of String)
+    Private WithEvents Clicker As New Timer With {.Interval = 50}
+
+    Protected Sub New()
+        Exec(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "strainbook.sql")))
+        Environment.SetEnvironmentVariable("STRAINBOOK_DB", DbPath)
+    End Sub
+
+    Protected Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
+        Using conn As New SqliteConnection("Data Source=" & DbPath), cmd As New SqliteCommand(sql, conn)
+            For Each v In values
+                cmd.Parameters.Add(New SqliteParameter With {.Value = v})
+            Next
+            conn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Protected Function Query(ByVal sql As String) As DataTable
+        Dim table As New DataTable
+        Using adapter As New SqliteDataAdapter(sql, "Data Source=" & DbPath)
+            adapter.Fill(table)
+        End Using
+        Return table
+    End Function
+
+    ''' <summary>Shows a window as the menu does; its Load runs.</summary>
+    Protected Function Open(Of T As {Form, New})() As T
+        Dim f As New T
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>The next message boxes are answered with these buttons (Yes, No, OK), in order.</summary>
+    Protected Sub Answer(ByVal ParamArray buttons() As String)
+        For Each b In buttons
+            Answers.Enqueue(b)
+        Next
+        Clicker.Start()
+    End Sub
+
+    Private Sub Clicker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clicker.Tick
+        For Each f As Form In Application.OpenForms
+            If Not f.Modal OrElse Answers.Count = 0 Then Continue For
+            For Each c As Control In f.Controls
+                If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = Answers.Peek() Then
+                    Answers.Dequeue()
+                    Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                    CType(c, Button).PerformClick()
+                    Return
+                End If
+            Next
+        Next
+    End Sub
+
+    ''' <summary>Picks a grid row as a mouse click does: it becomes the current, selected row and Click runs.</summary>
+    Protected Shared Sub ClickRow(ByVal grid As DataGrid, ByVal row As Integer)
+        grid.CurrentRowIndex = row
+        grid.Select(row)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The rows the grid shows, as its own list.</summary>
+    Protected Shared Function GridRows(ByVal grid As DataGrid) As CurrencyManager
+        Return CType(grid.BindingContext(grid.DataSource, grid.DataMember), CurrencyManager)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Clicker.Stop()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        Environment.SetEnvironmentVariable("STRAINBOOK_DB", Nothing)
+        IO.File.Delete(DbPath)
+    End Sub
+End Class
