@@ -127,6 +127,7 @@ Public Class FrBacterial
             myOleDbDataAdapter = New OleDb.OleDbDataAdapter("Select BacterialID,Genus, Strain, Species,PreservedForm, Location,datecollected,Source,Imagepath,description from Bacterial_Strains", myConnection)
             myOleDbDataAdapter.Fill(MyDataSet1, "Bacterial_Strains")
             DataGrid1.DataSource = MyDataSet1.DefaultViewManager
+            DataGrid1.DataMember = "Bacterial_Strains"
             DataGrid1.ColumnHeadersVisible = True
             DataGrid1.Refresh()
             myOleDbDataAdapter.Dispose()

@@ -159,6 +159,7 @@ Public Class FrClones
             Dim ds3 As New DataSet
             da3.Fill(ds3, "CLONE")
             DataGrid1.DataSource = ds3.DefaultViewManager
+            DataGrid1.DataMember = "CLONE"
             DataGrid1.ColumnHeadersVisible = True
             DataGrid1.Refresh()
             da3.Dispose()

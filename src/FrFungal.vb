@@ -220,6 +220,7 @@ Public Class FrFungal
 
             DataAdapter1.Fill(DB, "Fungal_Isolates")
             DataGrid1.DataSource = DB.DefaultViewManager
+            DataGrid1.DataMember = "Fungal_Isolates"
             DataGrid1.ColumnHeadersVisible = True
             DataGrid1.Refresh()
             DataAdapter1.Dispose()

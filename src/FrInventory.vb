@@ -30,13 +30,15 @@ Partial Public Class FrInventory
         Dim myDataAdapter As New OleDb.OleDbDataAdapter("Select OrderNum,PrimerID,Company, MonthPurchased, YearPurchased, Purification, Length,TM FROM Primer_Inventory", myConnection)
 
         Dim myDataSet As New DataSet
-        ' The table name given to Fill must match the grid's DataMember "Primer_Inventory" set in
-        ' the designer, or the grid shows no rows.
+        ' The table name given to Fill must match the grid's DataMember "Primer_Inventory", set
+        ' again after each new DataSource, or the grid shows no rows.
         myDataAdapter.Fill(myDataSet, "Primer_Inventory")
         DataGrid1.DataSource = myDataSet.DefaultViewManager
+        DataGrid1.DataMember = "Primer_Inventory"
         DataGrid1.ColumnHeadersVisible = True
         DataGrid1.Refresh()
         Dim i As Integer
+        CbMonth.Items.Clear()
         For i = 1 To 12
             CbMonth.Items.Add(i)
         Next
@@ -48,9 +50,9 @@ Partial Public Class FrInventory
         myDataAdapter1.Fill(myDataSet1, "Primer_Sequences")
 
 
-        CbPrimerID.DataSource = myDataSet1
         ' "Primer_Sequences" here must match the table name given to Fill above.
-        CbPrimerID.DisplayMember = "Primer_Sequences.PrimerID"
+        CbPrimerID.DataSource = myDataSet1.Tables("Primer_Sequences")
+        CbPrimerID.DisplayMember = "PrimerID"
         CbPrimerID.Refresh()
 
 
@@ -219,6 +221,7 @@ Partial Public Class FrInventory
 
             myDataAdapter.Fill(myDataSet, "Primer_Inventory")
             DataGrid1.DataSource = myDataSet.DefaultViewManager
+            DataGrid1.DataMember = "Primer_Inventory"
             DataGrid1.ColumnHeadersVisible = True
             DataGrid1.Refresh()
             myDataAdapter.Dispose()

@@ -191,6 +191,7 @@ Public Class FrPCRPrimerCombination
             ' The "PCRprimer_Combinations" table can now be located via the 
             ' "DefaultViewManger" property of the dataset
             DataGrid1.DataSource = myDataSet.DefaultViewManager
+            DataGrid1.DataMember = "PCRprimer_Combinations"
             DataGrid1.ColumnHeadersVisible = True
             DataGrid1.Refresh()
 

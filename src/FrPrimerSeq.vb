@@ -27,10 +27,11 @@ Partial Class FrPrimerSeq
         MyConnection2.ConnectionString = strConn
         MyAdapter2 = New OleDbDataAdapter("Select PrimerID,[5' to 3' sequence], Reference from primer_sequences", MyConnection2)
         DTSet2 = New DataSet
-        ' The table name must match DataGrid1.DataMember, set to "Primer_sequences" in the
-        ' designer, or the grid shows no rows.
+        ' The table name must match DataGrid1.DataMember, set again after each new DataSource, or
+        ' the grid shows no rows.
         MyAdapter2.Fill(DTSet2, "Primer_sequences")
         DataGrid1.DataSource = DTSet2.DefaultViewManager
+        DataGrid1.DataMember = "Primer_sequences"
         DataGrid1.ColumnHeadersVisible = True
         TxPrimerID.Text = ""
         TxSequence.Text = ""
@@ -124,6 +125,7 @@ Partial Class FrPrimerSeq
             DTSet3 = New DataSet
             MyAdapter3.Fill(DTSet3, "Primer_sequences")
             DataGrid1.DataSource = DTSet3.DefaultViewManager
+            DataGrid1.DataMember = "Primer_sequences"
             DataGrid1.ColumnHeadersVisible = True
             DataGrid1.Refresh()
             MyAdapter3.Dispose()

@@ -356,6 +356,7 @@ Public Class FrTissue
             myDataSet = New DataSet
             myOleDbDataAdapter.Fill(myDataSet, "Tissues")
             DataGrid1.DataSource = myDataSet.DefaultViewManager
+            DataGrid1.DataMember = "Tissues"
             DataGrid1.ColumnHeadersVisible = True
             DataGrid1.Refresh()
             myOleDbDataAdapter.Dispose()

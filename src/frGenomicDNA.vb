@@ -178,6 +178,7 @@ Public Class FrGenomicDNA
             Dim ds As New DataSet
             da.Fill(ds, "GenomicDNA_Stocks")
             DataGrid1.DataSource = ds.DefaultViewManager
+            DataGrid1.DataMember = "GenomicDNA_Stocks"
             DataGrid1.ColumnHeadersVisible = True
             DataGrid1.Refresh()
             da.Dispose()

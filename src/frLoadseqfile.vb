@@ -53,10 +53,10 @@ Public Class frLoadseqfile
 
         adoDataAdapter.Fill(adoDataSet, "sequences")
 
-        Me.CbListFile.DataSource = adoDataSet.DefaultViewManager
         ' The table was filled as "sequences"; DataSet table names match regardless of case when
         ' only one table has the name.
-        Me.CbListFile.DisplayMember = ("Sequences.FileName")
+        Me.CbListFile.DataSource = adoDataSet.Tables("Sequences")
+        Me.CbListFile.DisplayMember = ("FileName")
         CbListFile.Refresh()
     End Sub
 

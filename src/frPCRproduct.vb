@@ -201,8 +201,8 @@ Public Class frPCRproduct
         da.Fill(ds, "sequences")
 
         ' The sequence file list is bound to the files recorded for the chosen tissue.
-        CbSeqDataFile.DataSource = ds.DefaultViewManager
-        CbSeqDataFile.DisplayMember = "Sequences.FileName"
+        CbSeqDataFile.DataSource = ds.Tables("Sequences")
+        CbSeqDataFile.DisplayMember = "FileName"
         CbSeqDataFile.Refresh()
 
     End Sub
@@ -267,6 +267,7 @@ Public Class frPCRproduct
             da.Fill(dtTable, "PCR_product")
 
             DataGrid1.DataSource = dtTable.DefaultViewManager
+            DataGrid1.DataMember = "PCR_product"
 
             DataGrid1.ColumnHeadersVisible = True
             DataGrid1.Refresh()

@@ -39,6 +39,11 @@ Public MustInherit Class FormTest
         Return table
     End Function
 
+    ''' <summary>A table's rows as text, fields joined by |, rows by newlines.</summary>
+    Protected Shared Function Flat(ByVal table As DataTable) As String
+        Return String.Join(vbLf, table.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+    End Function
+
     ''' <summary>Shows a window as the menu does; its Load runs.</summary>
     Protected Function Open(Of T As {Form, New})() As T
         Dim f As New T
