@@ -60,18 +60,20 @@ Public MustInherit Class FormTest
         Clicker.Start()
     End Sub
 
+    ''' <summary>A rooted path answers a file dialog: it is typed as the file name and Open is clicked.</summary>
     Private Sub Clicker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clicker.Tick
-        For Each f As Form In Application.OpenForms
-            If Not f.Modal OrElse Answers.Count = 0 Then Continue For
-            For Each c As Control In f.Controls
-                If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = Answers.Peek() Then
-                    Answers.Dequeue()
-                    Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                    CType(c, Button).PerformClick()
-                    Return
-                End If
+        Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal)
+        If f Is Nothing OrElse Answers.Count = 0 Then Return
+        Dim button = Answers.Dequeue()
+        If IO.Path.IsPathRooted(button) Then
+            For Each c In f.Controls.OfType(Of ComboBox)()
+                c.Text = button
             Next
-        Next
+            button = "Open"
+        Else
+            Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+        End If
+        f.Controls.OfType(Of Button)().First(Function(c) c.Text.Replace("&", "") = button).PerformClick()
     End Sub
 
     ''' <summary>Picks a grid row as a mouse click does: it becomes the current, selected row and Click runs.</summary>
