@@ -102,6 +102,7 @@ Public Class frPCRproduct
         cbPurificationMethod.Text = ""
 
 
+        cbTissue.Items.Clear()
         FillComboBox(cbTissue, "Tissues", "Description")
         cbTissue.Text = ""
 
