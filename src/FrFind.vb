@@ -45,8 +45,6 @@ Public Class FrFind
 
         Dim strT As String
         ' Only one branch can match, since each compares cbType.Text to a different exact string.
-        ' "Clone", which is offered in the list, matches none of them and leaves the grid
-        ' unchanged.
         If cbType.Text = "Tissue" Then
 
             strT = "SELECT * FROM Tissues WHERE Description LIKE ?"
@@ -96,6 +94,18 @@ Public Class FrFind
             adapter.Fill(ds, "Bacterial_Strains")
             DataGrid1.DataSource = ds.DefaultViewManager
             DataGrid1.DataMember = "Bacterial_Strains"
+        End If
+
+        If cbType.Text = "Clone" Then
+            ' Clones are matched on CloneID, as they have no description.
+            strT = "SELECT * FROM CLONE WHERE CloneID LIKE ?"
+
+            Dim adapter As New OleDbDataAdapter(strT, Conn)
+            adapter.SelectCommand.Parameters.AddWithValue("?", "%" & Trim(cbDes.Text) & "%")
+            Dim ds As New DataSet
+            adapter.Fill(ds, "CLONE")
+            DataGrid1.DataSource = ds.DefaultViewManager
+            DataGrid1.DataMember = "CLONE"
         End If
 
         DataGrid1.ColumnHeadersVisible = True
@@ -210,6 +220,12 @@ Public Class FrFind
             cbDes.Items.Clear()
 
             Call FillComboBox(cbDes, "Bacterial_Strains", "BacterialID")
+        End If
+
+        If cbType.Text = "Clone" Then
+            cbDes.Items.Clear()
+
+            Call FillComboBox(cbDes, "CLONE", "CloneID")
         End If
 
     End Sub
