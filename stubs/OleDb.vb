@@ -121,8 +121,7 @@ Namespace Global.System.Data.OleDb
         End Property
 
         Public Function Fill(ByVal dataSet As DataSet) As Integer
-            Inner.SelectCommand = SelectCommand.ToSqlite()
-            Return Inner.Fill(dataSet)
+            Return Fill(dataSet, "Table")
         End Function
 
         Public Function Fill(ByVal dataSet As DataSet, ByVal table As String) As Integer

@@ -21,11 +21,8 @@ Public MustInherit Class FormTest
         Environment.SetEnvironmentVariable("STRAINBOOK_DB", DbPath)
     End Sub
 
-    Protected Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
+    Protected Sub Exec(ByVal sql As String)
         Using conn As New SqliteConnection("Data Source=" & DbPath), cmd As New SqliteCommand(sql, conn)
-            For Each v In values
-                cmd.Parameters.Add(New SqliteParameter With {.Value = v})
-            Next
             conn.Open()
             cmd.ExecuteNonQuery()
         End Using
