@@ -14,7 +14,19 @@ Module Module1
         Init()
         myConnection = New System.Data.OleDb.OleDbConnection(strConn)
         myConnection.Open()
+        ReportError()
 
+    End Function
+
+    ''' <summary>
+    ''' Under On Error Resume Next: shows the error the last failed step raised, if any, and closes
+    ''' the shared connection; True tells the caller to stop before it shows unsaved values as saved.
+    ''' </summary>
+    Function ReportError() As Boolean
+        If Err.Number = 0 Then Return False
+        MsgBox("Error: " & Err.Number & " - " & Err.Description, , "Unexpected Error")
+        If myConnection IsNot Nothing Then myConnection.Close()
+        Return True
     End Function
 
     Function CloseConn()
@@ -207,18 +219,22 @@ NextEntry:
             FileSize = FileLen(path & File)
             FileCount = FileCount + 1
             FileID = ""
-            Myquery = "INSERT INTO Sequences(FileName,TissueID,FileFormat,DateCreated,FilePath) VALUES (?,0,'" & FileID & "','" & FileDateTime(path & File) & "',?);"
+            ' The date is sent as its text, whose first characters frLoadseqfile's day search compares.
+            Myquery = "INSERT INTO Sequences(FileName,TissueID,FileFormat,DateCreated,FilePath) VALUES (?,0,'" & FileID & "',?,?);"
             cmd = New OleDb.OleDbCommand(Myquery)
             cmd.Parameters.Add(New OleDb.OleDbParameter("?", File))
+            cmd.Parameters.Add(New OleDb.OleDbParameter("?", CStr(FileDateTime(path & File))))
             cmd.Parameters.Add(New OleDb.OleDbParameter("?", path))
             cmd.Connection = myConnection
-            On Error Resume Next
+            ' A failed insert is not handled here: it ends the whole load and reaches the caller.
+            On Error GoTo 0
             cmd.ExecuteNonQuery()
-            MsgBox("Loading sequence files into the Database... done!")
             File = Dir()   ' Get next file
         Loop
+        myConnection.Close()
 
         ' check if it has any subdirectories
+        On Error GoTo 0
         If nDir > 0 Then
             For x = 0 To nDir - 1
                 ' Total it with the rest

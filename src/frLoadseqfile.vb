@@ -14,9 +14,10 @@ Public Class frLoadseqfile
     Private Sub frLoadseqfile_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         TxSearch.Text = ""
-        D = Now
+        ' The date alone, with no time, so that a short date leaves no hour digit in the search.
+        D = Today
         Text2.Text = "*.*"
-        ' Keeps the first ten characters of the current date text, the same cut the query makes on
+        ' Keeps at most the first ten characters of the date text, the same cut the query makes on
         ' DateCreated.
         DateSearch = Mid(Trim(D), 1, 10)
         TxDate.Text = DateSearch
@@ -52,6 +53,7 @@ Public Class frLoadseqfile
         adoDataSet = New DataSet
 
         adoDataAdapter.Fill(adoDataSet, "sequences")
+        ReportError()
 
         ' The table was filled as "sequences"; DataSet table names match regardless of case when
         ' only one table has the name.
@@ -140,8 +142,8 @@ Public Class frLoadseqfile
         Call OpenConn()
         SQLstring = ("UPDATE Sequences SET TissueID = " + ID.ToString + " WHERE FileName=?")
         mycommand = New OleDb.OleDbCommand(SQLstring)
-        ' FileName is set only by clicking a grid row; with no click it is still Nothing.
-        mycommand.Parameters.Add(New OleDbParameter("FileName", FileName))
+        ' FileName is set only by clicking a grid row; with no click it is still Nothing, sent as "".
+        mycommand.Parameters.Add(New OleDbParameter("FileName", If(FileName, "")))
         mycommand.Connection = myConnection
 
         mycommand.ExecuteNonQuery()
@@ -170,6 +172,7 @@ Public Class frLoadseqfile
 
         myFiles = Text2.Text
         num = FindFiles((path), myFiles, i, count, List1)
+        If Not ReportError() Then MsgBox("Loading sequence files into the Database... done!")
         List1.Visible = False
     End Sub
 
@@ -217,7 +220,8 @@ Public Class frLoadseqfile
         Dim selected As Boolean = False
         Dim i As Integer = 0
         On Error Resume Next
-        Do While selected = False
+        Dim rowCount As Integer = DataGrid1.BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count
+        Do While selected = False And i < rowCount
             If DataGrid1.IsSelected(i) = True Then
                 ' Column 0 is FileName, the only column the grid query selects.
                 FileName = DataGrid1(i, 0)

@@ -34,11 +34,17 @@ Public Class FindAndSequenceTests
         IO.Directory.CreateDirectory(IO.Path.Combine(folder, "run2"))
         IO.File.WriteAllText(IO.Path.Combine(folder, "a.ab1"), "A")
         IO.File.WriteAllText(IO.Path.Combine(folder, "run2", "b.ab1"), "B")
+        ' Files written earlier today, at an hour that starts with another digit than the hour now,
+        ' found on a machine whose short date is "dd-MM-yy".
+        For Each file In IO.Directory.GetFiles(folder, "*.ab1", IO.SearchOption.AllDirectories)
+            IO.File.SetLastWriteTime(file, Today.AddHours(If(Now.Hour < 10, 12, 5)))
+        Next
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-BE")
         Dim f = Open(Of frLoadseqfile)()
         f.TxSearch.Text = folder
-        Answer("OK", "OK")
+        Answer("OK")
         f.Button1.PerformClick()
-        Assert.Equal(2, Messages.Count)
+        Assert.Equal({"Loading sequence files into the Database... done!"}, Messages)
         Assert.Equal("a.ab1|0|" & folder & "\" & vbLf & "b.ab1|0|" & folder & "\run2\",
                      Flat(Query("SELECT FileName, TissueID, FilePath FROM Sequences ORDER BY FileName")))
 
@@ -54,6 +60,21 @@ Public Class FindAndSequenceTests
         f.ButRemoveFile.PerformClick()
         Assert.Equal(0, Query("SELECT FileName FROM Sequences WHERE TissueID = 1").Rows.Count)
         Assert.Equal(0, GridRows(f.DataGrid1).Count)
+        IO.Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Sub SequenceScanWithoutDatabaseSaysSoAndNotDone()
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
+        IO.Directory.CreateDirectory(folder)
+        IO.File.WriteAllText(IO.Path.Combine(folder, "a.ab1"), "A")
+        Dim f = Open(Of frLoadseqfile)()
+        Environment.SetEnvironmentVariable("STRAINBOOK_DB", DbPath & ".missing")
+        f.TxSearch.Text = folder
+        Answer("OK", "OK", "OK")
+        f.Button1.PerformClick()
+        Assert.Equal(2, Messages.Count)
+        Assert.All(Messages, Sub(m) Assert.StartsWith("Error: ", m))
         IO.Directory.Delete(folder, True)
     End Sub
 

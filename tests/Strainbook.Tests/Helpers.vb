@@ -15,6 +15,7 @@ Public MustInherit Class FormTest
     Protected ReadOnly Messages As New List(Of String)
     Private ReadOnly Answers As New Queue(Of String)
     Private WithEvents Clicker As New Timer With {.Interval = 50}
+    Private ReadOnly Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Protected Sub New()
         Exec(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "strainbook.sql")))
@@ -36,6 +37,11 @@ Public MustInherit Class FormTest
         Return table
     End Function
 
+    ''' <summary>The first field of each row a query returns, joined by |.</summary>
+    Protected Function Column(ByVal sql As String) As String
+        Return String.Join("|", Query(sql).Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+    End Function
+
     ''' <summary>A table's rows as text, fields joined by |, rows by newlines.</summary>
     Protected Shared Function Flat(ByVal table As DataTable) As String
         Return String.Join(vbLf, table.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
@@ -49,7 +55,7 @@ Public MustInherit Class FormTest
         Return f
     End Function
 
-    ''' <summary>The next message boxes are answered with these buttons (Yes, No, OK), in order.</summary>
+    ''' <summary>The next message boxes and file dialogs are answered with these buttons (Yes, No, OK, Cancel), in order.</summary>
     Protected Sub Answer(ByVal ParamArray buttons() As String)
         For Each b In buttons
             Answers.Enqueue(b)
@@ -68,15 +74,28 @@ Public MustInherit Class FormTest
             Next
             button = "Open"
         Else
-            Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+            Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(f)))
         End If
         f.Controls.OfType(Of Button)().First(Function(c) c.Text.Replace("&", "") = button).PerformClick()
     End Sub
 
-    ''' <summary>Picks a grid row as a mouse click does: it becomes the current, selected row and Click runs.</summary>
+    ''' <summary>Picks a grid row as a mouse click on its header does: it becomes the current, only selected row and Click runs.</summary>
     Protected Shared Sub ClickRow(ByVal grid As DataGrid, ByVal row As Integer)
+        ClickGrid(grid, row, True)
+    End Sub
+
+    ''' <summary>Clicks a cell of a row as a mouse does: the row becomes current, no row is selected, and Click runs.</summary>
+    Protected Shared Sub ClickCell(ByVal grid As DataGrid, ByVal row As Integer)
+        ClickGrid(grid, row, False)
+    End Sub
+
+    Private Shared Sub ClickGrid(ByVal grid As DataGrid, ByVal row As Integer, ByVal selectRow As Boolean)
+        For i = 0 To GridRows(grid).Count - 1
+            grid.UnSelect(i)
+        Next
         grid.CurrentRowIndex = row
-        grid.Select(row)
+        If selectRow Then grid.Select(row)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {EventArgs.Empty})
     End Sub
 
@@ -91,6 +110,7 @@ Public MustInherit Class FormTest
             f.Dispose()
         Next
         Environment.SetEnvironmentVariable("STRAINBOOK_DB", Nothing)
+        Threading.Thread.CurrentThread.CurrentCulture = Culture
         IO.File.Delete(DbPath)
     End Sub
 End Class
