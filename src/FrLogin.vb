@@ -12,9 +12,9 @@ Public Class FrLogin
 
     Private Sub ButLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButLogin.Click
 
-        ' Both fields are trimmed, so surrounding spaces are ignored; each account's password
-        ' equals its user name.
-        If (Trim(TxUser.Text) = "Greta" And Trim(TxPass.Text) = "Greta") Or (Trim(TxUser.Text) = "tomas" And Trim(TxPass.Text) = "tomas") Or (Trim(TxUser.Text) = "Petra" And Trim(TxPass.Text) = "Petra") Or (Trim(TxUser.Text) = "Admin" And Trim(TxPass.Text) = "Admin") Then
+        ' Both fields are trimmed, so surrounding spaces are ignored; the pair must be a row of the
+        ' database's User table.
+        If verifyPass(Trim(TxUser.Text), Trim(TxPass.Text)) Then
             Dim mainform As New FrMenu
             mainform.Show()
             ' Hidden rather than closed, so this form stays alive while the menu is open.

@@ -28,6 +28,8 @@ CREATE TABLE PCRprimer_Combinations (ForwardPrimer TEXT, ReversePrimer TEXT, Tar
   ExpectedFragmentSize INTEGER);
 CREATE TABLE Sequences (FileName TEXT, TissueID INTEGER, FileFormat TEXT, DateCreated TEXT, FilePath TEXT);
 CREATE TABLE User (username TEXT, password TEXT, right TEXT);
+-- The lab's four accounts, each password as its user name; change them here or in the database.
+INSERT INTO User(username, password) VALUES ('Greta', 'Greta'), ('tomas', 'tomas'), ('Petra', 'Petra'), ('Admin', 'Admin');
 CREATE TABLE cbLocation (Location TEXT);
 CREATE TABLE cbCultureMedium (CultureMedium TEXT);
 CREATE TABLE cbPCR_Target (Target TEXT);

@@ -16,11 +16,4 @@ Public Class DatabaseTests
         Module1.FillComboBox(cb, "cbLocation", "Location")
         Assert.Equal({"Freezer", "Shelf 2"}, cb.Items.Cast(Of String))
     End Sub
-
-    <Fact>
-    Sub VerifyPassAcceptsStoredUserOnly()
-        Exec("INSERT INTO User VALUES ('Petra', 'secret', 'admin')")
-        Assert.True(Module1.verifyPass("Petra", "secret"))
-        Assert.False(Module1.verifyPass("Petra", "Petra"))
-    End Sub
 End Class

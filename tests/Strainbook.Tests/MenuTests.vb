@@ -23,6 +23,19 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Sub LogOnChecksTheUserTable()
+        Exec("UPDATE User SET password = 'secret' WHERE username = 'Petra'")
+        Dim login = Open(Of FrLogin)()
+        login.TxPass.Text = "Petra"
+        Answer("OK")
+        login.ButLogin.PerformClick()
+        Assert.Equal({"You entered incorrect username or password, Please enter again"}, Messages)
+        login.TxPass.Text = "secret"
+        login.ButLogin.PerformClick()
+        Assert.False(login.Visible)
+    End Sub
+
+    <Fact>
     Sub HelpMenuOpensAboutAndHowToUse()
         Dim menu = Open(Of FrMenu)()
         menu.MenuItem18.PerformClick()
