@@ -13,7 +13,7 @@ Partial Public Class FrInventory
     ''' <summary>
     ''' OrderNum and PrimerID keep the key of the row picked in the grid, so Update and Delete still
     ''' find that row after the user edits the text boxes. Mode is 0 for a new order, 1 for editing
-    ''' a picked row and 2 once Delete has been pressed.
+    ''' a picked row and 2 once a delete has been confirmed.
     ''' </summary>
     Dim OrderNum, PrimerID As String
     Dim Mode As Integer
@@ -33,6 +33,7 @@ Partial Public Class FrInventory
         ' The table name given to Fill must match the grid's DataMember "Primer_Inventory", set
         ' again after each new DataSource, or the grid shows no rows.
         myDataAdapter.Fill(myDataSet, "Primer_Inventory")
+        ReportError()
         DataGrid1.DataSource = myDataSet.DefaultViewManager
         DataGrid1.DataMember = "Primer_Inventory"
         DataGrid1.ColumnHeadersVisible = True
@@ -123,7 +124,10 @@ Partial Public Class FrInventory
         Dim rowCount As Integer
         bSelected = False
         Flush()
-        Mode = 1
+        ' Add mode until a selected row is found: a click on a cell alone selects no row and leaves
+        ' the cleared fields for a new order.
+        Mode = 0
+        ButDelete.Enabled = False
         index = 0
         On Error Resume Next
         ' Rows are counted through the same DataSource and DataMember the grid shows, so the index
@@ -146,7 +150,7 @@ Partial Public Class FrInventory
                 TxLength.Text = DataGrid1.Item(index, 6)
                 TxTemperature.Text = DataGrid1.Item(index, 7)
 
-
+                Mode = 1
                 ButUpdate.Enabled = True
                 ButDelete.Enabled = True
                 bSelected = True
@@ -210,6 +214,7 @@ Partial Public Class FrInventory
             cmdAdd.Parameters.AddWithValue("Length", CDbl(TxLength.Text))
             cmdAdd.Parameters.AddWithValue("TM", TxTemperature.Text)
             cmdAdd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             cmdAdd.Dispose()
 
             Init()
@@ -228,7 +233,8 @@ Partial Public Class FrInventory
             myDataSet.Dispose()
 
             lConnection.Close()
-
+            ' Another Update would store the same order again, so it waits for Add or a grid row.
+            ButUpdate.Enabled = False
 
         End If
 
@@ -262,6 +268,10 @@ Partial Public Class FrInventory
             cmdUpdate.Parameters.AddWithValue("OldOrderNum", OrderNum)
             cmdUpdate.Parameters.AddWithValue("OldPrimerID", PrimerID)
             cmdUpdate.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
+            ' The row is now stored under the key in the boxes.
+            OrderNum = TxOrderNum.Text
+            PrimerID = CbPrimerID.Text
             ' The open grid is written in place instead of reloading it from the table.
             DataGrid1.Item(DataGrid1.CurrentRowIndex, 0) = TxOrderNum.Text
             DataGrid1.Item(DataGrid1.CurrentRowIndex, 1) = CbPrimerID.Text
@@ -278,7 +288,6 @@ Partial Public Class FrInventory
 
     Private Sub ButDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButDelete.Click
         On Error Resume Next
-        Mode = 2
         Dim answer As MsgBoxResult
         Dim msg As String
         Dim style As MsgBoxStyle
@@ -289,6 +298,7 @@ Partial Public Class FrInventory
         title = "Delete Comfirmation"
         answer = MsgBox(msg, style, title)
         If answer = MsgBoxResult.Yes Then
+            Mode = 2
             strSQL = "DELETE FROM Primer_Inventory " & _
             " WHERE OrderNum=? AND PrimerID=?"
             OpenConn()
@@ -298,6 +308,7 @@ Partial Public Class FrInventory
             cmdDelete.Parameters.AddWithValue("OrderNum", OrderNum)
             cmdDelete.Parameters.AddWithValue("PrimerID", PrimerID)
             cmdDelete.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             DataGrid1.Refresh()
             cmdDelete.Dispose()
 

@@ -45,6 +45,7 @@ Public Class FrPCRPrimerCombination
         myDataSet = New DataSet
 
         myDataadapter.Fill(myDataSet, "PCRprimer_Combinations")
+        ReportError()
 
         'DataGrid
         DataGrid1.DataSource = myDataSet.DefaultViewManager
@@ -75,11 +76,15 @@ Public Class FrPCRPrimerCombination
         Dim finished As Boolean = False
 
         Flush()
-        Mode = 1
+        ' Add mode until a selected row is found: a click on a cell alone selects no row and leaves
+        ' the cleared inputs for a new combination.
+        Mode = 0
+        ButDelete.Enabled = False
 
         i = 0
         On Error Resume Next
-        While finished = False
+        Dim rowCount As Integer = DataGrid1.BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count
+        While finished = False And i < rowCount
             ' Only the first selected row is loaded into the inputs; the loop ends there.
             If DataGrid1.IsSelected(i) Then
                 ' Columns are read by position 0 to 4. This assumes the grid shows ForwardPrimer,
@@ -92,6 +97,7 @@ Public Class FrPCRPrimerCombination
                 TxAnnealingTemp.Text = CStr(DataGrid1(i, 3))
                 TxExpectedFragmentSize.Text = CStr(DataGrid1(i, 4))
 
+                Mode = 1
                 ButUpdate.Enabled = True
                 ButDelete.Enabled = True
                 finished = True
@@ -111,6 +117,7 @@ Public Class FrPCRPrimerCombination
         TxTarget.Text = ""
         TxAnnealingTemp.Text = "0.0"
         TxExpectedFragmentSize.Text = "0"
+        ButUpdate.Enabled = True
         Mode = 0
     End Sub
 
@@ -123,8 +130,9 @@ Public Class FrPCRPrimerCombination
     End Sub
 
     Private Sub ButUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButUpdate.Click
-        ' Under On Error Resume Next a failing statement is skipped and the rest still run. For
-        ' example, a non-numeric temperature in CDbl gives no message to the user.
+        ' Under On Error Resume Next a failing statement is skipped and the rest still run. A
+        ' failed save, for example from a non-numeric temperature in CDbl, is reported after the
+        ' command and stops here.
         On Error Resume Next
         OpenConn()
         Dim s As String
@@ -162,6 +170,10 @@ Public Class FrPCRPrimerCombination
 
             ' Execute our SQL
             objCmd.ExecuteNonQuery()
+            If ReportError() Then
+                myCommand.Close()
+                Exit Sub
+            End If
 
             ' Close the command object
             objCmd.Dispose()
@@ -197,7 +209,9 @@ Public Class FrPCRPrimerCombination
 
             myDataAdapter.Dispose()
             myDataSet.Dispose()
-            DataConnection.Close()
+            myCommand.Close()
+            ' Another Update would store the same combination again, so it waits for Add or a row.
+            ButUpdate.Enabled = False
         End If
 
         If Mode = 1 Then
@@ -224,6 +238,10 @@ Public Class FrPCRPrimerCombination
             myUpdCmd.Parameters.AddWithValue("@OldReversePrimer", If(Reverse, ""))
             myUpdCmd.Connection = myConnection
             myUpdCmd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
+            ' The row is now stored under the primers in the combo boxes.
+            Forward = cbForward.Text
+            Reverse = cbReverse.Text
 
             ' The grid row is changed in place instead of being reloaded. CurrentRowIndex must
             ' therefore still be the row that was clicked.
@@ -264,13 +282,15 @@ Public Class FrPCRPrimerCombination
             cmd.Parameters.AddWithValue("@ReversePrimer", If(Reverse, ""))
             cmd.Connection = myConnection
             cmd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             DataGrid1.Refresh()
             cmd.Dispose()
             myConnection.Close()
 
             ' Reloading re-reads the table and clears the inputs, so the deleted row disappears
-            ' from the grid.
+            ' from the grid. Update waits for Add or a row, as its key is gone.
             Load_PCRPrimerCombination()
+            ButUpdate.Enabled = False
         Else
         End If
 

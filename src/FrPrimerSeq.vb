@@ -3,8 +3,8 @@ Partial Class FrPrimerSeq
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Mode decides what Update does: 0 inserts a new row, 1 edits the selected row; Delete sets 2,
-    ''' and Update then does nothing.
+    ''' Mode decides what Update does: 0 inserts a new row, 1 edits the selected row; a confirmed
+    ''' Delete sets 2, and Update then does nothing.
     ''' </summary>
     Dim Mode As Integer
     Dim strSQL As String
@@ -30,6 +30,7 @@ Partial Class FrPrimerSeq
         ' The table name must match DataGrid1.DataMember, set again after each new DataSource, or
         ' the grid shows no rows.
         MyAdapter2.Fill(DTSet2, "Primer_sequences")
+        ReportError()
         DataGrid1.DataSource = DTSet2.DefaultViewManager
         DataGrid1.DataMember = "Primer_sequences"
         DataGrid1.ColumnHeadersVisible = True
@@ -47,12 +48,16 @@ Partial Class FrPrimerSeq
         Dim row As Integer
         Dim done As Boolean
         done = False
-        Mode = 1
+        ' Add mode until a selected row is found: a click on a cell alone selects no row and leaves
+        ' the cleared fields for a new primer.
+        Mode = 0
+        ButDelete.Enabled = False
         row = 0
         Flush()
 
         On Error Resume Next
-        Do While done = False
+        Dim rowCount As Integer = DataGrid1.BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count
+        Do While done = False And row < rowCount
             If DataGrid1.IsSelected(row) = True Then
                 ' Column 0 is PrimerID, 1 the sequence and 2 the reference, in the order of the
                 ' SELECT.
@@ -60,6 +65,7 @@ Partial Class FrPrimerSeq
                 TxPrimerID.Text = DataGrid1.Item(row, 0)
                 TxSequence.Text = DataGrid1.Item(row, 1)
                 TxReference.Text = DataGrid1.Item(row, 2)
+                Mode = 1
                 ButUpdate.Enabled = True
                 ButDelete.Enabled = True
                 done = True
@@ -117,6 +123,7 @@ Partial Class FrPrimerSeq
             MyCommand3.Parameters.AddWithValue("?", TxReference.Text)
             MyCommand3.Connection = myConnection
             MyCommand3.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             MyCommand3.Dispose()
             Init()
             MyConnection3 = New OleDbConnection
@@ -131,6 +138,8 @@ Partial Class FrPrimerSeq
             MyAdapter3.Dispose()
             DTSet3.Dispose()
             MyConnection3.Close()
+            ' Another Update would store the same primer again, so it waits for Add or a grid row.
+            ButUpdate.Enabled = False
         End If
         If Mode = 1 Then
             If TxPrimerID.Text = "" Then
@@ -148,6 +157,9 @@ Partial Class FrPrimerSeq
             MyCommand2.Parameters.AddWithValue("?", ID)
             MyCommand2.Connection = myConnection
             MyCommand2.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
+            ' The row is now stored under the Primer ID in the box.
+            ID = TxPrimerID.Text
             ' Only the grid's current row is overwritten here; the table is not read again.
             DataGrid1.Item(DataGrid1.CurrentRowIndex, 0) = TxPrimerID.Text
             DataGrid1.Item(DataGrid1.CurrentRowIndex, 1) = TxSequence.Text
@@ -162,18 +174,19 @@ Partial Class FrPrimerSeq
         Dim Message As String
         Dim Choice As MsgBoxResult
 
-        Mode = 2
         On Error Resume Next
         Message = "Do you  really want to delete the Primer :" & ID & " ?"
         ' DefaultButton2 makes No the default, so pressing Enter does not delete.
         Choice = MsgBox(Message, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.DefaultButton2, "Delete Comfirmation")
         If Choice = MsgBoxResult.Yes Then
+            Mode = 2
             strSQL = "DELETE FROM Primer_sequences WHERE PrimerID = ?"
             OpenConn()
             MyCommand3 = New OleDbCommand(strSQL)
             MyCommand3.Parameters.AddWithValue("?", ID)
             MyCommand3.Connection = myConnection
             MyCommand3.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             DataGrid1.Refresh()
             MyCommand3.Dispose()
             myConnection.Close()
