@@ -66,6 +66,7 @@ Public Class FrBacterial
         ' written in ButUpdate_Click.
         Dim myOleDbDataAdapter As New OleDb.OleDbDataAdapter("Select BacterialID,Genus, Strain, Species,PreservedForm, Location,datecollected,Source,Imagepath,description from Bacterial_Strains", BacterialConnection)
         myOleDbDataAdapter.Fill(MyDataSet1, "Bacterial_Strains")
+        ReportError()
         DataGrid1.DataSource = MyDataSet1.DefaultViewManager
         DataGrid1.ColumnHeadersVisible = True
         DataGrid1.DataMember = "Bacterial_Strains"
@@ -114,6 +115,7 @@ Public Class FrBacterial
             cmd_add.Parameters.AddWithValue("@ImagePath", Tximagepath.Text)
             cmd_add.Parameters.AddWithValue("@Description", TxDescription.Text)
             cmd_add.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             cmd_add.Dispose()
             Init()
             Dim RefreshConnection As OleDb.OleDbConnection
@@ -133,7 +135,8 @@ Public Class FrBacterial
             myOleDbDataAdapter.Dispose()
             MyDataSet1.Dispose()
             RefreshConnection.Close()
-
+            ' Another Update would store the same strain again, so it waits for Add or a grid row.
+            ButUpdate.Enabled = False
         End If
         If Mode = 1 Then
             If TxBacterialID.Text = "" Then
@@ -162,6 +165,9 @@ Public Class FrBacterial
             ' case.
             cmdUpdate.Parameters.AddWithValue("@OldBacterialID", If(ID, ""))
             cmdUpdate.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
+            ' The row is now stored under the Bacterial ID in the box.
+            ID = TxBacterialID.Text
 
             ' Cells are written directly instead of reloading the table; indexes 0 to 9 follow the
             ' SELECT order in Load_Bacterial.
@@ -280,21 +286,25 @@ Public Class FrBacterial
         TxDescription.Text = ""
         TxBacterialID.Focus()
         ' Switches the Update button to inserting the record being typed.
+        ButUpdate.Enabled = True
         Mode = 0
     End Sub
 
     Private Sub DataGrid1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGrid1.Click
         Dim Show_ID As Integer
         Dim find As Boolean = False
-        ' Update mode is set before the scan, even when no row turns out to be selected.
-        Mode = 1
+        ' Add mode until a selected row is found: a click on a cell alone selects no row and leaves
+        ' the cleared fields for a new strain.
+        Mode = 0
+        ButDelete.Enabled = False
         Show_ID = 0
-        ' Fields start cleared, so a cell whose read fails leaves its box empty, or at the default
-        ' location.
+        ' Fields start cleared, so a cell whose read fails leaves its box empty; an empty location
+        ' is read as empty, not as the default location.
         Flush()
         On Error Resume Next
+        Dim rowCount As Integer = DataGrid1.BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count
         ' Rows are scanned from index 0 and only the first selected row is loaded.
-        While find = False
+        While find = False And Show_ID < rowCount
             If DataGrid1.IsSelected(Show_ID) = True Then
                 ID = DataGrid1.Item(Show_ID, 0)
                 TxBacterialID.Text = DataGrid1.Item(Show_ID, 0)
@@ -302,7 +312,7 @@ Public Class FrBacterial
                 TxStrain.Text = DataGrid1.Item(Show_ID, 2)
                 TxSpecies.Text = DataGrid1.Item(Show_ID, 3)
                 TxPreservedForm.Text = DataGrid1.Item(Show_ID, 4)
-                TxLocation.Text = DataGrid1.Item(Show_ID, 5)
+                TxLocation.Text = DataGrid1.Item(Show_ID, 5).ToString()
                 TxDateCollected.Text = DataGrid1.Item(Show_ID, 6)
                 TxSource.Text = DataGrid1.Item(Show_ID, 7)
                 ' Cleared first so that a failed read of the path cell leaves no earlier path in
@@ -315,6 +325,7 @@ Public Class FrBacterial
                     ShowMyImage(Tximagepath.Text, 192, 128, True)
                 Else
                 End If
+                Mode = 1
                 ButUpdate.Enabled = True
                 ButDelete.Enabled = True
                 find = True
@@ -338,11 +349,14 @@ Public Class FrBacterial
             cmdDelete.Connection = myConnection
             cmdDelete.Parameters.AddWithValue("@BacterialID", If(ID, ""))
             cmdDelete.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             DataGrid1.Refresh()
             cmdDelete.Dispose()
             myConnection.Close()
-            ' Reloads the grid and clears the text boxes; ID keeps the deleted value.
+            ' Reloads the grid and clears the text boxes; ID keeps the deleted value, so Update
+            ' waits for Add or a grid row.
             Call Load_Bacterial()
+            ButUpdate.Enabled = False
         Else
             Exit Sub
         End If
@@ -365,8 +379,8 @@ Public Class FrBacterial
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' The dialog result is not checked; after Cancel, FileName keeps its previous value.
-        OpenFileDialog1.ShowDialog()
+        ' Cancel leaves the path as it is.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim result As String = OpenFileDialog1.FileName
         Tximagepath.Text = Trim(result)
     End Sub

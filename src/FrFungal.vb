@@ -35,6 +35,7 @@ Public Class FrFungal
         Dim DB As New DataSet()
 
         DataAdapter1.Fill(DB, "Fungal_Isolates")
+        ReportError()
 
         DataGrid1.DataSource = DB.DefaultViewManager
         ' DataMember picks the Fungal_Isolates table out of the DataSet's view manager. Without it
@@ -72,12 +73,16 @@ Public Class FrFungal
         ' (for example a null value) skips its assignment and leaves the box empty instead of
         ' showing the previous record.
         Flush()
-        Mode = 1 ' Set Edit Mode
+        ' Add mode until a selected row is found: a click on a cell alone selects no row and leaves
+        ' the cleared fields for a new isolate.
+        Mode = 0
+        ButDelete.Enabled = False
         i = 0
 
         On Error Resume Next
+        Dim rowCount As Integer = DataGrid1.BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count
         ' Rows are scanned from the top, and only the first selected row is loaded.
-        Do Until flag
+        Do Until flag Or i >= rowCount
             If DataGrid1.IsSelected(i) Then
 
                 ' The clicked row's key is kept separately so that Update and Delete target that
@@ -97,6 +102,7 @@ Public Class FrFungal
                 TxMAcroscopicAppearance.Text = DataGrid1.Item(i, 9)
                 TxMicroscopicAppearance.Text = DataGrid1.Item(i, 10)
                 TxComment.Text = DataGrid1.Item(i, 11)
+                Mode = 1 ' Set Edit Mode
                 ButUpdate.Enabled = True
                 ButDelete.Enabled = True
                 flag = True
@@ -173,7 +179,7 @@ Public Class FrFungal
     End Sub
 
     Private Sub ButUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButUpdate.Click
-        ' Errors are not reported here, so a failed command gives the user no message.
+        ' A failed command is reported after it runs, and the grid is then left as it was.
         On Error Resume Next
 
         ' Perform field validation before updating database. 
@@ -208,6 +214,7 @@ Public Class FrFungal
 
             oCmd.Connection = myConnection
             oCmd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             oCmd.Dispose()
             Init() ' Refresh Database Connection
 
@@ -226,6 +233,8 @@ Public Class FrFungal
             DataAdapter1.Dispose()
             DB.Dispose()
             conFungal.Close()
+            ' Another Update would store the same isolate again, so it waits for Add or a grid row.
+            ButUpdate.Enabled = False
         End If
 
         If Mode = 1 Then ' Edit Mode
@@ -259,7 +268,9 @@ Public Class FrFungal
             ' ID field.
             oCmd.Parameters.AddWithValue("?", ID)
             oCmd.ExecuteNonQuery()
-
+            If ReportError() Then Exit Sub
+            ' The row is now stored under the ID in the box.
+            ID = TxID.Text
 
             ' The grid cells of the current row are overwritten in place rather than requeried.
             ' This assumes CurrentRowIndex is still the row that was clicked.
@@ -295,13 +306,15 @@ Public Class FrFungal
             oCmd.Connection = myConnection
             oCmd.Parameters.AddWithValue("?", ID)
             oCmd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             DataGrid1.Refresh()
             oCmd.Dispose()
             myConnection.Close()
 
             ' Reloading drops the deleted row from the grid, clears the fields and refills the
-            ' medium list.
+            ' medium list. Update waits for Add or a grid row, as its ID is gone.
             Load_Fungal()
+            ButUpdate.Enabled = False
         Else ' User chose No
 
         End If

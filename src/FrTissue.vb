@@ -117,9 +117,10 @@ Public Class FrTissue
         '   TissueID, Description,Column1,Row, Available,BoxName,Location,DateCollected,Type,SpeciesCode,Species,Genus,Variety,Authority,CollectedBy,Treatment,Tissue,CultivationMethod ,Comments 
 
         Flush()
-        ' Mode is set to edit even when no selected row is found. In that case ID keeps whatever
-        ' value it held before.
-        Mode = 1
+        ' Add mode until a selected row is found: a click on a cell alone selects no row and leaves
+        ' the cleared fields for a new tissue, whatever ID held before.
+        Mode = 0
+        ButDelete.Enabled = False
         '   click to get selected row
         '  At this point you have to find if a row has been clicked and if so 
         'which row it is. Note that while the row is always the CurrentRecord 
@@ -166,6 +167,7 @@ Public Class FrTissue
                 TxAccuracy.Text = CStr(DataGrid1.Item(recordNo, 23))
                 TxEstimatedAmount.Text = CStr(DataGrid1.Item(recordNo, 24))
                 TxComments.Text = CStr(DataGrid1.Item(recordNo, 25))
+                Mode = 1
                 ButUpdate.Enabled = True
                 ButDelete.Enabled = True
                 i = True
@@ -312,8 +314,8 @@ Public Class FrTissue
         myCommand.Parameters.AddWithValue("?", TxTissue.Text)
         myCommand.Parameters.AddWithValue("?", TxCultivationMethod.Text)
         myCommand.Parameters.AddWithValue("?", TxGPS_Unit.Text)
-        ' CDbl throws on empty or non-numeric text, and the Update handler has no error handling.
-        ' That is why every clearing routine resets the three GPS boxes to "0.0" rather than "".
+        ' CDbl throws on empty or non-numeric text, and the Update handler then reports the failed
+        ' save. That is why every clearing routine resets the three GPS boxes to "0.0" rather than "".
         myCommand.Parameters.AddWithValue("?", CDbl(TxX_GPS.Text))
         myCommand.Parameters.AddWithValue("?", CDbl(TxY_GPS.Text))
         myCommand.Parameters.AddWithValue("?", CDbl(TxZ_GPS.Text))
@@ -330,6 +332,8 @@ Public Class FrTissue
 
         '   TissueID, Description,Column1,Row, Available,BoxName,Location,DateCollected,Type,SpeciesCode,Species,Genus,Variety,Authority,CollectedBy,Treatment,Tissue,CultivationMethod ,Comments 
 
+        ' A failing step is skipped; the failed save is reported after the command runs.
+        On Error Resume Next
         OpenConn()
         Dim strSQL As String
         Dim myOleDbDataAdapter As OleDbDataAdapter
@@ -347,6 +351,10 @@ Public Class FrTissue
             myConnection1.Open()
             myCommand1.Connection = myConnection1
             myCommand1.ExecuteNonQuery()
+            If ReportError() Then
+                myConnection1.Close()
+                Exit Sub
+            End If
             myCommand1.Dispose()
             '   Refresh the grid to reflect the addition of the new record
             Init()
@@ -361,7 +369,9 @@ Public Class FrTissue
             DataGrid1.Refresh()
             myOleDbDataAdapter.Dispose()
             myDataSet.Dispose()
-            myConnection2.Close()
+            myConnection1.Close()
+            ' Another Update would store the same tissue again, so it waits for Add or a grid row.
+            ButUpdate.Enabled = False
 
         End If
         If Mode = 1 Then
@@ -378,6 +388,7 @@ Public Class FrTissue
             ' this method.
             myAccessCommand.Connection = myConnection
             myAccessCommand.ExecuteNonQuery() 'Execute statement
+            If ReportError() Then Exit Sub
             ' The edited values are written back into the grid's current row instead of reloading
             ' the table. The indexes must match the ones used when the row was read.
             DataGrid1.Item(DataGrid1.CurrentRowIndex, 0) = ID
@@ -437,13 +448,15 @@ Public Class FrTissue
             myAccessCommand.Parameters.AddWithValue("?", CInt(ID))
             myAccessCommand.Connection = myConnection
             myAccessCommand.ExecuteNonQuery() 'Execute statement
+            If ReportError() Then Exit Sub
             ' Refresh the grid to reflect the deletion of the record
             DataGrid1.Refresh()
             myAccessCommand.Dispose() 'Release resources  
             myConnection.Close() ' Release connection
             ' The grid is reloaded and every field is cleared, so the deleted row's values do not
-            ' stay on screen.
+            ' stay on screen. Update waits for Add or a grid row, as its ID is gone.
             Load_Tissue()
+            ButUpdate.Enabled = False
         Else
         End If
     End Sub

@@ -13,6 +13,7 @@ Public Class SampleTests
         f.TxGenus.Text = "Pseudomonas"
         f.TxDescription.Text = "soil"
         f.ButUpdate.PerformClick()
+        f.ButUpdate.PerformClick()
         Assert.Equal("B2|Pseudomonas|||| -80 Freezer ||||soil", Flat(Query("SELECT * FROM Bacterial_Strains WHERE BacterialID = 'B2'")))
         Assert.Equal(2, GridRows(f.DataGrid1).Count)
 
@@ -21,17 +22,40 @@ Public Class SampleTests
         f.TxBacterialID.Text = "B3"
         f.TxStrain.Text = "PA14"
         f.ButUpdate.PerformClick()
-        Assert.Equal("B3|Pseudomonas|PA14||| -80 Freezer ||||soil", Flat(Query("SELECT * FROM Bacterial_Strains WHERE Genus = 'Pseudomonas'")))
+        f.TxSource.Text = "field"
+        f.ButUpdate.PerformClick()
+        Assert.Equal("B3|Pseudomonas|PA14||| -80 Freezer ||field||soil", Flat(Query("SELECT * FROM Bacterial_Strains WHERE Genus = 'Pseudomonas'")))
         Assert.Equal("PA14", f.DataGrid1(1, 2))
+
+        ' An ID that the table already holds is refused, and the grid keeps the stored row.
+        Exec("CREATE UNIQUE INDEX BacterialKey ON Bacterial_Strains(BacterialID)")
+        f.TxBacterialID.Text = "B1"
+        Answer("OK")
+        f.ButUpdate.PerformClick()
+        Assert.StartsWith("Error: ", Messages.Single())
+        Assert.Equal("B3", f.DataGrid1(1, 0))
+
+        ' A click on a cell picks no row: Update then adds the strain typed, not an edit of B3.
+        ClickCell(f.DataGrid1, 0)
+        f.TxBacterialID.Text = "B4"
+        f.ButUpdate.PerformClick()
+        Assert.Equal("B1|B3|B4", Column("SELECT BacterialID FROM Bacterial_Strains ORDER BY 1"))
+
+        ' A strain with no location shows none, rather than the default location.
+        ClickRow(f.DataGrid1, 0)
+        Assert.Equal("", f.TxLocation.Text)
 
         ClickRow(f.DataGrid1, 1)
         Answer("No")
         f.ButDelete.PerformClick()
-        Assert.Equal(2, Query("SELECT * FROM Bacterial_Strains").Rows.Count)
+        Assert.Equal(3, Query("SELECT * FROM Bacterial_Strains").Rows.Count)
         Answer("Yes")
         f.ButDelete.PerformClick()
-        Assert.Equal("B1", Query("SELECT BacterialID FROM Bacterial_Strains").Rows(0)(0))
-        Assert.Equal(1, GridRows(f.DataGrid1).Count)
+        Assert.Equal("B1|B4", Column("SELECT BacterialID FROM Bacterial_Strains ORDER BY 1"))
+        Assert.Equal(2, GridRows(f.DataGrid1).Count)
+        f.TxBacterialID.Text = "B7"
+        f.ButUpdate.PerformClick()
+        Assert.Equal("B1", f.DataGrid1(0, 0))
     End Sub
 
     <Fact>
@@ -49,6 +73,10 @@ Public Class SampleTests
         f.ButUpdate.PerformClick()
         ClickRow(f.DataGrid1, 0)
         Assert.Equal(6, f.img.Image.Width)
+        f.Tximagepath.Text = "gram.png"
+        Answer("Cancel")
+        f.Button1.PerformClick()
+        Assert.Equal("gram.png", f.Tximagepath.Text)
         IO.File.Delete(png)
     End Sub
 
@@ -78,6 +106,7 @@ Public Class SampleTests
         f.TxGenus.Text = "Fusarium"
         f.cbCultureMedium.Text = "PDA"
         f.ButUpdate.PerformClick()
+        f.ButUpdate.PerformClick()
         Assert.Equal("F1|True||Fusarium||PDA||||||", Flat(Query("SELECT * FROM Fungal_Isolates")))
         Assert.Equal(1, GridRows(f.DataGrid1).Count)
 
@@ -86,17 +115,37 @@ Public Class SampleTests
         f.TxID.Text = "F2"
         f.CkAvailable.Checked = False
         f.ButUpdate.PerformClick()
-        Assert.Equal("F2|False||Fusarium||PDA||||||", Flat(Query("SELECT * FROM Fungal_Isolates")))
+        f.TxSpecies.Text = "oxysporum"
+        f.ButUpdate.PerformClick()
+        Assert.Equal("F2|False||Fusarium|oxysporum|PDA||||||", Flat(Query("SELECT * FROM Fungal_Isolates")))
         Assert.Equal(False, f.DataGrid1(0, 1))
+
+        ' An ID that the table already holds is refused, and the grid keeps the stored row.
+        Exec("INSERT INTO Fungal_Isolates(ID) VALUES ('F9')")
+        Exec("CREATE UNIQUE INDEX FungalKey ON Fungal_Isolates(ID)")
+        f.TxID.Text = "F9"
+        Answer("OK")
+        f.ButUpdate.PerformClick()
+        Assert.StartsWith("Error: ", Messages.Single())
+        Assert.Equal("F2", f.DataGrid1(0, 0))
+
+        ' A click on a cell picks no row: Update then adds the isolate typed, not an edit of F2.
+        ClickCell(f.DataGrid1, 0)
+        f.TxID.Text = "F5"
+        f.ButUpdate.PerformClick()
+        Assert.Equal("F2|F5|F9", Column("SELECT ID FROM Fungal_Isolates ORDER BY 1"))
 
         ClickRow(f.DataGrid1, 0)
         Answer("No")
         f.ButDelete.PerformClick()
-        Assert.Equal(1, Query("SELECT * FROM Fungal_Isolates").Rows.Count)
+        Assert.Equal(3, Query("SELECT * FROM Fungal_Isolates").Rows.Count)
         Answer("Yes")
         f.ButDelete.PerformClick()
-        Assert.Equal(0, Query("SELECT * FROM Fungal_Isolates").Rows.Count)
-        Assert.Equal(0, GridRows(f.DataGrid1).Count)
+        Assert.Equal("F5|F9", Column("SELECT ID FROM Fungal_Isolates ORDER BY 1"))
+        Assert.Equal(2, GridRows(f.DataGrid1).Count)
+        f.TxID.Text = "F7"
+        f.ButUpdate.PerformClick()
+        Assert.Equal("F9", f.DataGrid1(0, 0))
     End Sub
 
     <Fact>
@@ -116,6 +165,7 @@ Public Class SampleTests
         f.TxY_GPS.Text = "45.5"
         f.TxComments.Text = "washed"
         f.ButUpdate.PerformClick()
+        f.ButUpdate.PerformClick()
         Assert.Equal("8|root tip|||False||Freezer #2||Plant|||||||||||0|45.5|0||||washed", Flat(Query("SELECT * FROM Tissues WHERE TissueID = 8")))
         Assert.Equal(2, GridRows(f.DataGrid1).Count)
         Assert.Equal(26, Query("SELECT * FROM Tissues").Columns.Count)
@@ -129,13 +179,39 @@ Public Class SampleTests
         Assert.Equal("8|root tip|||True||Freezer #2||Plant|||Pinus||||||||0|45.5|0||||washed", Flat(Query("SELECT * FROM Tissues WHERE TissueID = 8")))
         Assert.Equal("Pinus", f.DataGrid1(1, 11))
 
+        ' A coordinate that is not a number is refused, and the grid keeps the stored row.
+        f.TxGenus.Text = "Picea"
+        f.TxX_GPS.Text = "east"
+        Answer("OK")
+        f.ButUpdate.PerformClick()
+        Assert.StartsWith("Error: ", Messages.Single())
+        Assert.Equal("Pinus", f.DataGrid1(1, 11))
+
+        ' A click on a cell picks no row: Update then adds a tissue and leaves tissue 8 as it was.
+        ClickCell(f.DataGrid1, 0)
+        f.TxDescription.Text = "stem"
+        f.ButUpdate.PerformClick()
+        Assert.Equal("8|root tip|||True||Freezer #2||Plant|||Pinus||||||||0|45.5|0||||washed", Flat(Query("SELECT * FROM Tissues WHERE TissueID = 8")))
+        Assert.Equal("stem", Query("SELECT Description FROM Tissues WHERE TissueID = 9").Rows(0)(0))
+
+        ' A tissue that a DNA stock still uses is not deleted, and the user is told why.
+        Exec("CREATE TRIGGER KeepUsedTissue BEFORE DELETE ON Tissues WHEN EXISTS (SELECT * FROM GenomicDNA_Stocks WHERE TissueID = OLD.TissueID) BEGIN SELECT RAISE(ABORT, 'tissue in use'); END")
+        Exec("INSERT INTO GenomicDNA_Stocks(TissueID) VALUES (9)")
+        ClickRow(f.DataGrid1, 2)
+        Answer("Yes", "OK")
+        f.ButDelete.PerformClick()
+        Assert.Contains("tissue in use", Messages.Last())
+        Assert.Equal(3, Query("SELECT * FROM Tissues").Rows.Count)
+
         ClickRow(f.DataGrid1, 0)
         Answer("No")
         f.ButDelete.PerformClick()
-        Assert.Equal(2, Query("SELECT * FROM Tissues").Rows.Count)
+        Assert.Equal(3, Query("SELECT * FROM Tissues").Rows.Count)
         Answer("Yes")
         f.ButDelete.PerformClick()
-        Assert.Equal(8L, Query("SELECT TissueID FROM Tissues").Rows(0)(0))
-        Assert.Equal(1, GridRows(f.DataGrid1).Count)
+        Assert.Equal("8|9", Column("SELECT TissueID FROM Tissues"))
+        Assert.Equal(2, GridRows(f.DataGrid1).Count)
+        f.ButUpdate.PerformClick()
+        Assert.Equal("root tip", f.DataGrid1(0, 1))
     End Sub
 End Class
