@@ -46,6 +46,7 @@ Public Class FrClones
 
         'Fill the Dataset with Adapater
         a.Fill(ds, "CLONE")
+        ReportError()
 
         ' Binding to the view manager with DataMember "CLONE" selects the table name given to
         ' Fill.
@@ -89,28 +90,33 @@ Public Class FrClones
         Dim Done As Boolean = False
         Flush()
 
-        Mode = 1
+        ' Add mode until a selected row is found: a click on a cell alone selects no row and leaves
+        ' the cleared fields for a new clone.
+        Mode = 0
+        ButDelete.Enabled = False
         i = 0
         On Error Resume Next
+        Dim rowCount As Integer = DataGrid1.BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count
         ' gets value from selected row
-        Do Until Done
+        Do Until Done Or i >= rowCount
             If DataGrid1.IsSelected(i) Then
                 ID = DataGrid1(i, 0)
                 ' The grid holds the numeric productID; it is looked up to show the matching
                 ' description in the combo box.
                 CbPCRproduct.Text = getName("PCR_product", "productID", "Description", CStr(CInt(DataGrid1(i, 1))))
-                ' A DBNull cell makes CStr raise an error. On Error Resume Next skips that
-                ' assignment, so the box keeps the value that Flush put there.
-                TxVector.Text = CStr(DataGrid1(i, 2))
-                TxDateLigated.Text = CStr(DataGrid1(i, 3))
-                TxMethodUsed.Text = CStr(DataGrid1(i, 4))
+                ' ToString reads an empty (DBNull) cell as "", so no default that Flush put in a box
+                ' stays there to be saved as this clone's value.
+                TxVector.Text = DataGrid1(i, 2).ToString()
+                TxDateLigated.Text = DataGrid1(i, 3).ToString()
+                TxMethodUsed.Text = DataGrid1(i, 4).ToString()
                 ckSuccess.Checked = (DataGrid1(i, 5))
-                TxDateTransformed.Text = CStr(DataGrid1(i, 6))
-                TxCellLine.Text = CStr(DataGrid1(i, 7))
-                TxGlycerolStockLocation.Text = CStr(DataGrid1(i, 8))
-                TxInsertSize.Text = CStr(DataGrid1(i, 9))
-                TxSeqFileName.Text = CStr(DataGrid1(i, 10))
-                TxComments.Text = CStr(DataGrid1(i, 11))
+                TxDateTransformed.Text = DataGrid1(i, 6).ToString()
+                TxCellLine.Text = DataGrid1(i, 7).ToString()
+                TxGlycerolStockLocation.Text = DataGrid1(i, 8).ToString()
+                TxInsertSize.Text = DataGrid1(i, 9).ToString()
+                TxSeqFileName.Text = DataGrid1(i, 10).ToString()
+                TxComments.Text = DataGrid1(i, 11).ToString()
+                Mode = 1
                 ButUpdate.Enabled = True
                 ButDelete.Enabled = True
                 Done = True
@@ -150,6 +156,7 @@ Public Class FrClones
             cmd.Parameters.AddWithValue("@Comments", TxComments.Text)
             cmd.Connection = myConnection
             cmd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             cmd.Dispose()
             Init()
             Dim cn As System.Data.OleDb.OleDbConnection
@@ -165,7 +172,8 @@ Public Class FrClones
             da3.Dispose()
             ds3.Dispose()
             cn.Close()
-
+            ' Another Update would store the same clone again, so it waits for Add or a grid row.
+            ButUpdate.Enabled = False
         End If
         ' Mode is not changed by the insert branch, so at most one of the two branches runs on
         ' each click.
@@ -195,6 +203,7 @@ Public Class FrClones
 
             cmd.Connection = myConnection
             cmd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             cmd.Dispose()
             ' Writes the saved values back into the current grid row, so the change shows without
             ' reloading from the database. The indexes follow the SELECT column order in
@@ -297,11 +306,13 @@ Public Class FrClones
             Dim cmd As New OleDb.OleDbCommand(strSQL)
             cmd.Connection = myConnection
             cmd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             DataGrid1.Refresh()
             cmd.Dispose()
             myConnection.Close()
-            'Reload clones
+            'Reload clones; Update waits for Add or a grid row, as its ID is gone
             Load_Clones()
+            ButUpdate.Enabled = False
         Else
             Exit Sub
         End If

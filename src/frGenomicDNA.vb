@@ -80,7 +80,10 @@ Public Class FrGenomicDNA
         Dim rowCount As Integer
         flag = False
         Call Flush()
-        Mode = 1
+        ' Add mode until a selected row is found: a click on a cell alone selects no row and leaves
+        ' the cleared fields for a new stock.
+        Mode = 0
+        ButDelete.Enabled = False
         i = 0
         ' Any failing statement below is skipped and the next one runs. A null cell therefore
         ' leaves its field as Flush set it.
@@ -113,6 +116,7 @@ Public Class FrGenomicDNA
 
                 TxPurificationMethod.Text = DataGrid1.Item(i, 14)
                 TxKitUsed.Text = DataGrid1.Item(i, 15)
+                Mode = 1
                 ButUpdate.Enabled = True
                 ButDelete.Enabled = True
                 flag = True
@@ -168,9 +172,10 @@ Public Class FrGenomicDNA
             cmd.Parameters.AddWithValue("@Comments", TxPurificationMethod.Text)
             cmd.Parameters.AddWithValue("@KitUsed", TxKitUsed.Text)
             cmd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             cmd.Dispose()
             ' The grid is filled from a fresh query so the database-assigned ID of the new row
-            ' shows up. Mode stays 0, so pressing Update again inserts another record.
+            ' shows up. Update then waits for Add or a grid row, so the record is not added twice.
             Init()
             Dim objDC As New OleDbConnection
             objDC.ConnectionString = strConn
@@ -184,7 +189,7 @@ Public Class FrGenomicDNA
             da.Dispose()
             ds.Dispose()
             objDC.Close()
-
+            ButUpdate.Enabled = False
         End If
         If Mode = 1 Then 'Edit or Update mode
             strName = getID("tissues", "tissueID", "Description", Me.cbTissue.Text)
@@ -230,6 +235,7 @@ Public Class FrGenomicDNA
 
             ' Execute SQL query.
             cmd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
 
             ' The edited row is written back into the grid in place rather than reloaded. This
             ' keeps the grid position.
@@ -351,11 +357,14 @@ Public Class FrGenomicDNA
             Dim cmd As New OleDbCommand(strSQL)
             cmd.Connection = myConnection
             cmd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             DataGrid1.Refresh()
             cmd.Dispose()
             myConnection.Close()
-            ' Reloading also clears every field, so no deleted record is left on screen to edit.
+            ' Reloading also clears every field, and Update waits for Add or a grid row, so no
+            ' deleted record is left on screen to edit.
             Call Load_GenomicDNA()
+            ButUpdate.Enabled = False
         Else
 
         End If

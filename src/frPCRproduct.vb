@@ -59,6 +59,7 @@ Public Class frPCRproduct
         ds = New DataSet()
         ' Fill opens conn itself when it is closed and closes it again afterwards.
         da.Fill(ds, "PCR_product")
+        ReportError()
 
         DataGrid1.DataSource = ds.DefaultViewManager
         DataGrid1.DataMember = "PCR_product"
@@ -114,14 +115,18 @@ Public Class frPCRproduct
 		Dim strTissue As String
 
         Flush()
-        Mode = 1
+        ' Add mode until a selected row is found: a click on a cell alone selects no row and leaves
+        ' the cleared fields for a new product.
+        Mode = 0
+        ButDelete.Enabled = False
 
         i = 0
 
         On Error Resume Next
+        Dim rowCount As Integer = DataGrid1.BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count
         ' Scans rows from 0 and stops at the first selected one. ID, Mode 1 and the enabled
         ' buttons then tie later Update and Delete to that row.
-        While (flag = False)
+        While (flag = False) And i < rowCount
 
 			If DataGrid1.IsSelected(i) = True Then
 				' Indices 0 to 16 follow the column order of the SELECT in Load_PCRproduct.
@@ -135,7 +140,6 @@ Public Class frPCRproduct
 				TxGelImageFile.Text = CStr(DataGrid1.Item(i, 5))
                 cbTarget.Text = CStr(DataGrid1.Item(i, 6))
 				TxMethod.Text = CStr(DataGrid1.Item(i, 7))
-				CbSeqDataFile.Text = CStr(DataGrid1.Item(i, 8))
 				TxComments.Text = CStr(DataGrid1.Item(i, 9))
                 TxSource.Text = CStr(DataGrid1.Item(i, 10))
                 TxDate.Text = CStr(DataGrid1.Item(i, 11))
@@ -149,8 +153,11 @@ Public Class frPCRproduct
                 strTissue = getName("tissues", "tissueID", "Description", CStr(DataGrid1.Item(i, 16)))
 
                 cbTissue.Text = strTissue
+                ' Set after the tissue, whose change lists that tissue's files in this box.
+                CbSeqDataFile.Text = CStr(DataGrid1.Item(i, 8))
 
 				'############## BUTTONS ######################################"""
+				Mode = 1
 				ButUpdate.Enabled = True
 				ButDelete.Enabled = True
 				flag = True
@@ -210,8 +217,8 @@ Public Class frPCRproduct
 
     Private Sub ButUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButUpdate.Click
 
-        ' With On Error Resume Next, a failing statement is skipped without a message and the
-        ' following statements still run.
+        ' With On Error Resume Next, a failing statement is skipped and the following statements
+        ' still run; a failed save is reported after the command and stops here.
         On Error Resume Next
         OpenConn()
         Dim strUpdSQL As String
@@ -228,17 +235,18 @@ Public Class frPCRproduct
 
         If Mode = 0 Then 'ADD
 
-            strInsSQL = "INSERT INTO PCR_product(Description,ForwardPrimer,ReversePrimer,[ng/uL],GelImageFile, Target,Method,SequenceDataFile,Comments,Source,Date1,column1,row, Location,PurificationMethod,TissueID) VALUES (?,?,?," & _
-             CDbl(TxnguL.Text) & ",?,?,?,?,?,?,?,?,?,?,?," & _
+            strInsSQL = "INSERT INTO PCR_product(Description,ForwardPrimer,ReversePrimer,[ng/uL],GelImageFile, Target,Method,SequenceDataFile,Comments,Source,Date1,column1,row, Location,PurificationMethod,TissueID) VALUES (?,?,?,?," & _
+             "?,?,?,?,?,?,?,?,?,?,?," & _
              TissueID & ")"
 
             Dim insertCMD As OleDbCommand = New OleDbCommand(strInsSQL, myConnection)
             insertCMD.Connection = myConnection
-            ' The same positional rule applies here: 14 parameters for the 14 ? markers, skipping
-            ' [ng/uL] and TissueID, which are concatenated into strInsSQL.
+            ' The same positional rule applies here: 15 parameters for the 15 ? markers, skipping
+            ' TissueID, which is concatenated into strInsSQL.
             insertCMD.Parameters.AddWithValue("@Description", TxDescription.Text)
             insertCMD.Parameters.AddWithValue("@ForwardPrimer", cbForward.Text)
             insertCMD.Parameters.AddWithValue("@ReversePrimer", cbReverse.Text)
+            insertCMD.Parameters.AddWithValue("@nguL", CDbl(TxnguL.Text))
             insertCMD.Parameters.AddWithValue("@GelImageFile", TxGelImageFile.Text)
             insertCMD.Parameters.AddWithValue("@Target", cbTarget.Text)
             insertCMD.Parameters.AddWithValue("@Method", TxMethod.Text)
@@ -251,6 +259,7 @@ Public Class frPCRproduct
             insertCMD.Parameters.AddWithValue("@Location", cbLocation.Text)
             insertCMD.Parameters.AddWithValue("@PurificationMethod", cbPurificationMethod.Text)
             insertCMD.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             insertCMD.Dispose()
 
             Init()
@@ -275,7 +284,8 @@ Public Class frPCRproduct
             da.Dispose()
             dtTable.Dispose()
             conn.Close()
-
+            ' Another Update would store the same product again, so it waits for Add or a grid row.
+            ButUpdate.Enabled = False
         End If
 
         If Mode = 1 Then 'UPDATE   Mode
@@ -283,7 +293,7 @@ Public Class frPCRproduct
             strUpdSQL = "UPDATE PCR_product SET Description=?" & _
              ",ForwardPrimer=?" & _
              ",ReversePrimer=?" & _
-             ",[ng/uL]=" & CDbl(TxnguL.Text) & _
+             ",[ng/uL]=?" & _
              ",GelImageFile=?" & _
              ",Target=?" & _
              ",Method=?" & _
@@ -302,11 +312,12 @@ Public Class frPCRproduct
             cmd = New OleDbCommand(strUpdSQL)
             cmd.Connection = myConnection
             ' OleDb fills the ? markers by position, not by name, so these calls must follow the
-            ' order of the ? in strUpdSQL. [ng/uL] and TissueID are written into the text and get
-            ' no parameter.
+            ' order of the ? in strUpdSQL. TissueID and ID are written into the text and get no
+            ' parameter.
             cmd.Parameters.AddWithValue("@Description", TxDescription.Text)
             cmd.Parameters.AddWithValue("@ForwardPrimer", cbForward.Text)
             cmd.Parameters.AddWithValue("@ReversePrimer", cbReverse.Text)
+            cmd.Parameters.AddWithValue("@nguL", CDbl(TxnguL.Text))
             cmd.Parameters.AddWithValue("@GelImageFile", TxGelImageFile.Text)
             cmd.Parameters.AddWithValue("@Target", cbTarget.Text)
             cmd.Parameters.AddWithValue("@Method", TxMethod.Text)
@@ -319,6 +330,7 @@ Public Class frPCRproduct
             cmd.Parameters.AddWithValue("@Location", cbLocation.Text)
             cmd.Parameters.AddWithValue("@PurificationMethod", cbPurificationMethod.Text)
             cmd.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             cmd.Dispose()
 
             ' The grid row is patched in place instead of refetched, using the same column indices
@@ -436,12 +448,15 @@ Public Class frPCRproduct
             Dim deleteCMD As OleDbCommand = New OleDbCommand(strSQL)
             deleteCMD.Connection = myConnection
             deleteCMD.ExecuteNonQuery()
+            If ReportError() Then Exit Sub
             DataGrid1.Refresh()
             deleteCMD.Dispose()
             myConnection.Close()
 
-            ' Reloading rebuilds the grid from the database and empties the input fields.
+            ' Reloading rebuilds the grid from the database and empties the input fields; Update
+            ' waits for Add or a grid row, as its ID is gone.
             Load_PCRproduct()
+            ButUpdate.Enabled = False
         Else
             Exit Sub
         End If
