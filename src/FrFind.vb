@@ -35,7 +35,8 @@ Public Class FrFind
     Private Sub ButSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSearch.Click
         Call Init()
         ' From here on any error, including a failed connection or query, is skipped and execution
-        ' continues with the next statement. Init above still raises errors normally.
+        ' continues with the next statement; a failed search is reported and the box keeps its
+        ' text. Init above still raises errors normally.
         On Error Resume Next
         Dim strS As String
         strS = strConn
@@ -107,6 +108,7 @@ Public Class FrFind
             DataGrid1.DataSource = ds.DefaultViewManager
             DataGrid1.DataMember = "CLONE"
         End If
+        If ReportError() Then Exit Sub
 
         DataGrid1.ColumnHeadersVisible = True
 
@@ -175,15 +177,16 @@ Public Class FrFind
 
             Call FillComboBox(cbDes, "Bacterial_Strains", "BacterialID")
 
-            strT = "SELECT Description,Column1,Row, BoxName,Location FROM Tissues WHERE Description =?"
+            strT = "SELECT * FROM Bacterial_Strains WHERE BacterialID =?"
 
             Dim adapter As New OleDbDataAdapter(strT, Conn)
             adapter.SelectCommand.Parameters.AddWithValue("?", Trim(cbDes.Text))
             Dim ds As New DataSet
-            adapter.Fill(ds, "Tissues")
+            adapter.Fill(ds, "Bacterial_Strains")
             DataGrid1.DataSource = ds.DefaultViewManager
-            DataGrid1.DataMember = "Tissues"
+            DataGrid1.DataMember = "Bacterial_Strains"
         End If
+        If ReportError() Then Exit Sub
 
         DataGrid1.ColumnHeadersVisible = True
 
