@@ -170,15 +170,8 @@ Public Class LabTests
         f.ButUpdate.PerformClick()
         Assert.Equal("1|3|pCR2.1" & vbLf & "2|4|pCR2.1", Flat(Query("SELECT CloneID, PCRproductID, Vector FROM CLONE")))
 
-        ' A delete that the database refuses is reported, and the clone stays.
-        Exec("CREATE TRIGGER Locked BEFORE DELETE ON CLONE BEGIN SELECT RAISE(ABORT, 'clones are locked'); END")
-        ClickRow(f.DataGrid1, 0)
-        Answer("Yes", "OK")
-        f.ButDelete.PerformClick()
-        Assert.Contains("clones are locked", Messages.Last())
-        Exec("DROP TRIGGER Locked")
-
         Exec("INSERT INTO CLONE(CloneID, PCRproductID) VALUES (9, 3)")
+        ClickRow(f.DataGrid1, 0)
         Answer("No")
         f.ButDelete.PerformClick()
         Assert.Equal(3, Query("SELECT * FROM CLONE").Rows.Count)

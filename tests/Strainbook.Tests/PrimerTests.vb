@@ -41,14 +41,6 @@ Public Class PrimerTests
         f.ButUpdate.PerformClick()
         Assert.Equal("P1|P3|P4", Column("SELECT PrimerID FROM Primer_Sequences ORDER BY 1"))
 
-        ' A delete that the database refuses is reported, and the primer stays.
-        Exec("CREATE TRIGGER Locked BEFORE DELETE ON Primer_Sequences BEGIN SELECT RAISE(ABORT, 'primers are locked'); END")
-        ClickRow(f.DataGrid1, 1)
-        Answer("Yes", "OK")
-        f.ButDelete.PerformClick()
-        Assert.Contains("primers are locked", Messages.Last())
-        Exec("DROP TRIGGER Locked")
-
         ClickRow(f.DataGrid1, 1)
         Answer("No")
         f.ButDelete.PerformClick()

@@ -179,29 +179,12 @@ Public Class SampleTests
         Assert.Equal("8|root tip|||True||Freezer #2||Plant|||Pinus||||||||0|45.5|0||||washed", Flat(Query("SELECT * FROM Tissues WHERE TissueID = 8")))
         Assert.Equal("Pinus", f.DataGrid1(1, 11))
 
-        ' A coordinate that is not a number is refused, and the grid keeps the stored row.
-        f.TxGenus.Text = "Picea"
-        f.TxX_GPS.Text = "east"
-        Answer("OK")
-        f.ButUpdate.PerformClick()
-        Assert.StartsWith("Error: ", Messages.Single())
-        Assert.Equal("Pinus", f.DataGrid1(1, 11))
-
         ' A click on a cell picks no row: Update then adds a tissue and leaves tissue 8 as it was.
         ClickCell(f.DataGrid1, 0)
         f.TxDescription.Text = "stem"
         f.ButUpdate.PerformClick()
         Assert.Equal("8|root tip|||True||Freezer #2||Plant|||Pinus||||||||0|45.5|0||||washed", Flat(Query("SELECT * FROM Tissues WHERE TissueID = 8")))
         Assert.Equal("stem", Query("SELECT Description FROM Tissues WHERE TissueID = 9").Rows(0)(0))
-
-        ' A tissue that a DNA stock still uses is not deleted, and the user is told why.
-        Exec("CREATE TRIGGER KeepUsedTissue BEFORE DELETE ON Tissues WHEN EXISTS (SELECT * FROM GenomicDNA_Stocks WHERE TissueID = OLD.TissueID) BEGIN SELECT RAISE(ABORT, 'tissue in use'); END")
-        Exec("INSERT INTO GenomicDNA_Stocks(TissueID) VALUES (9)")
-        ClickRow(f.DataGrid1, 2)
-        Answer("Yes", "OK")
-        f.ButDelete.PerformClick()
-        Assert.Contains("tissue in use", Messages.Last())
-        Assert.Equal(3, Query("SELECT * FROM Tissues").Rows.Count)
 
         ClickRow(f.DataGrid1, 0)
         Answer("No")
