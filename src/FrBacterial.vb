@@ -20,8 +20,8 @@ Public Class FrBacterial
     Dim MyImage As System.Drawing.Bitmap
 
     ''' <summary>
-    ''' BacterialID of the row last clicked in the grid; update and delete use it as the WHERE
-    ''' value, so renaming an ID in the text box still finds the stored row.
+    ''' BacterialID of the row last clicked in the grid, or last saved; update and delete use it as
+    ''' the WHERE value, so renaming an ID in the text box still finds the stored row.
     ''' </summary>
     Dim ID As String
     ''' <summary>

@@ -11,8 +11,8 @@ Public Class FrFungal
     ''' </summary>
     Dim Mode As Integer
     ''' <summary>
-    ''' This is the key of the record loaded from the grid. It is used as the WHERE value for update
-    ''' and delete.
+    ''' This is the key of the record loaded from the grid, or last saved. It is used as the WHERE
+    ''' value for update and delete.
     ''' </summary>
     Dim ID As String
     Private Sub FrFungal_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -11,9 +11,9 @@ Partial Public Class FrInventory
     End Sub
 
     ''' <summary>
-    ''' OrderNum and PrimerID keep the key of the row picked in the grid, so Update and Delete still
-    ''' find that row after the user edits the text boxes. Mode is 0 for a new order, 1 for editing
-    ''' a picked row and 2 once a delete has been confirmed.
+    ''' OrderNum and PrimerID keep the key of the row picked in the grid, or last saved, so Update and
+    ''' Delete still find that row after the user edits the text boxes. Mode is 0 for a new order, 1
+    ''' for editing a picked row and 2 once a delete has been confirmed.
     ''' </summary>
     Dim OrderNum, PrimerID As String
     Dim Mode As Integer

@@ -6,8 +6,8 @@ Public Class FrPCRPrimerCombination
     Dim Mode As Integer
 
     ''' <summary>
-    ''' Holds the forward and reverse primer of the clicked row. They are the key for UPDATE and
-    ''' DELETE. Before any click they are Nothing and are sent as "".
+    ''' Holds the forward and reverse primer of the clicked row, as last saved. They are the key for
+    ''' UPDATE and DELETE. Before any click they are Nothing and are sent as "".
     ''' </summary>
     Dim Forward, Reverse As String
 

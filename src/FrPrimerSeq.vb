@@ -9,8 +9,8 @@ Partial Class FrPrimerSeq
     Dim Mode As Integer
     Dim strSQL As String
     ''' <summary>
-    ''' Holds the Primer ID as it was when the row was picked, so Update and Delete can still find
-    ''' that row after the ID box is edited.
+    ''' Holds the Primer ID as it was when the row was picked or last saved, so Update and Delete can
+    ''' still find that row after the ID box is edited.
     ''' </summary>
     Dim ID As String
 
