@@ -38,7 +38,7 @@ Public Class FrBacterial
 
     End Sub
 
-    Private Sub TxSource_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxImgPath.TextChanged
+    Private Sub TxImgPath_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxImgPath.TextChanged
 
     End Sub
 
@@ -291,35 +291,35 @@ Public Class FrBacterial
     End Sub
 
     Private Sub DataGrid1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGrid1.Click
-        Dim Show_ID As Integer
+        Dim row As Integer
         Dim find As Boolean = False
         ' Add mode until a selected row is found: a click on a cell alone selects no row and leaves
         ' the cleared fields for a new strain.
         Mode = 0
         ButDelete.Enabled = False
-        Show_ID = 0
+        row = 0
         ' Fields start cleared, so a cell whose read fails leaves its box empty; an empty location
         ' is read as empty, not as the default location.
         Flush()
         On Error Resume Next
         Dim rowCount As Integer = DataGrid1.BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count
         ' Rows are scanned from index 0 and only the first selected row is loaded.
-        While find = False And Show_ID < rowCount
-            If DataGrid1.IsSelected(Show_ID) = True Then
-                ID = DataGrid1.Item(Show_ID, 0)
-                TxBacterialID.Text = DataGrid1.Item(Show_ID, 0)
-                TxGenus.Text = DataGrid1.Item(Show_ID, 1)
-                TxStrain.Text = DataGrid1.Item(Show_ID, 2)
-                TxSpecies.Text = DataGrid1.Item(Show_ID, 3)
-                TxPreservedForm.Text = DataGrid1.Item(Show_ID, 4)
-                TxLocation.Text = DataGrid1.Item(Show_ID, 5).ToString()
-                TxDateCollected.Text = DataGrid1.Item(Show_ID, 6)
-                TxSource.Text = DataGrid1.Item(Show_ID, 7)
+        While find = False And row < rowCount
+            If DataGrid1.IsSelected(row) = True Then
+                ID = DataGrid1.Item(row, 0)
+                TxBacterialID.Text = DataGrid1.Item(row, 0)
+                TxGenus.Text = DataGrid1.Item(row, 1)
+                TxStrain.Text = DataGrid1.Item(row, 2)
+                TxSpecies.Text = DataGrid1.Item(row, 3)
+                TxPreservedForm.Text = DataGrid1.Item(row, 4)
+                TxLocation.Text = DataGrid1.Item(row, 5).ToString()
+                TxDateCollected.Text = DataGrid1.Item(row, 6)
+                TxSource.Text = DataGrid1.Item(row, 7)
                 ' Cleared first so that a failed read of the path cell leaves no earlier path in
                 ' the box.
                 Tximagepath.Text = ""
-                Tximagepath.Text = DataGrid1.Item(Show_ID, 8)
-                TxDescription.Text = DataGrid1.Item(Show_ID, 9)
+                Tximagepath.Text = DataGrid1.Item(row, 8)
+                TxDescription.Text = DataGrid1.Item(row, 9)
                 ' With an empty path the previous picture stays in img.
                 If Len(Tximagepath.Text) > 0 Then
                     ShowMyImage(Tximagepath.Text, 192, 128, True)
@@ -330,7 +330,7 @@ Public Class FrBacterial
                 ButDelete.Enabled = True
                 find = True
             End If
-            Show_ID = Show_ID + 1
+            row = row + 1
         End While
         Exit Sub
     End Sub

@@ -129,21 +129,21 @@ Public Class FrClones
     End Sub
 
     Private Sub ButUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButUpdate.Click
-        Dim strSQL, genID, genStr As String
+        Dim strSQL, productID As String
         On Error Resume Next
         OpenConn()
         If Mode = 0 Then
             ' The combo box shows the product description, so it is mapped back to its productID
             ' before saving.
-            genID = getID("PCR_product", "productID", "Description", CbPCRproduct.Text)
-            genStr = "INSERT INTO CLONE " & _
+            productID = getID("PCR_product", "productID", "Description", CbPCRproduct.Text)
+            strSQL = "INSERT INTO CLONE " & _
             "(PCRproductID,Vector,dateLigated,MethodUsed,Success,DateTransformed,CellLine,GlycerolStockLocation, " & _
             "InsertSize,SequenceFileName,Comments) " & _
               " VALUES (?,?,?,?,?,?,?,?,?,?,?)"
-            Dim cmd As New OleDb.OleDbCommand(genStr, myConnection)
+            Dim cmd As New OleDb.OleDbCommand(strSQL, myConnection)
             ' OLE DB binds the ? placeholders by position, not by name, so these parameters must
             ' be added in the same order as the column list above.
-            cmd.Parameters.AddWithValue("@PCRproductID", CInt(genID))
+            cmd.Parameters.AddWithValue("@PCRproductID", CInt(productID))
             cmd.Parameters.AddWithValue("@Vector", TxVector.Text)
             cmd.Parameters.AddWithValue("@dateLigated", TxDateLigated.Text)
             cmd.Parameters.AddWithValue("@MethodUsed", TxMethodUsed.Text)
@@ -178,17 +178,17 @@ Public Class FrClones
         ' Mode is not changed by the insert branch, so at most one of the two branches runs on
         ' each click.
         If Mode = 1 Then
-            genID = getID("PCR_product", "productID", "Description", CbPCRproduct.Text)
-            genStr = "UPDATE CLONE SET " & _
+            productID = getID("PCR_product", "productID", "Description", CbPCRproduct.Text)
+            strSQL = "UPDATE CLONE SET " & _
             "PCRproductID= ?,Vector=?,DateLigated=?,MethodUsed=?," & _
             "Success=?,DateTransformed=?,CellLine=?," & _
             "GlycerolStockLocation=?,InsertSize=?,SequenceFileName=?," & _
             "Comments=? WHERE  CloneID=?"
 
-            Dim cmd As New OleDb.OleDbCommand(genStr)
+            Dim cmd As New OleDb.OleDbCommand(strSQL)
             ' The parameters follow the order of the ? marks in the SET list, with CloneID last
             ' for the WHERE clause. Reordering either one writes values into the wrong columns.
-            cmd.Parameters.AddWithValue("@PCRproductID", CInt(genID))
+            cmd.Parameters.AddWithValue("@PCRproductID", CInt(productID))
             cmd.Parameters.AddWithValue("@Vector", TxVector.Text)
             cmd.Parameters.AddWithValue("@DateLigated", TxDateLigated.Text)
             cmd.Parameters.AddWithValue("@MethodUsed", TxMethodUsed.Text)
@@ -209,7 +209,7 @@ Public Class FrClones
             ' reloading from the database. The indexes follow the SELECT column order in
             ' Load_Clones.
             DataGrid1(DataGrid1.CurrentRowIndex, 0) = ID
-            DataGrid1(DataGrid1.CurrentRowIndex, 1) = genID
+            DataGrid1(DataGrid1.CurrentRowIndex, 1) = productID
             DataGrid1(DataGrid1.CurrentRowIndex, 2) = TxVector.Text
             DataGrid1(DataGrid1.CurrentRowIndex, 3) = TxDateLigated.Text
             DataGrid1(DataGrid1.CurrentRowIndex, 4) = TxMethodUsed.Text

@@ -27,7 +27,7 @@ Partial Public Class FrFungal
     Friend WithEvents ButAdd As System.Windows.Forms.Button
     Friend WithEvents ButUpdate As System.Windows.Forms.Button
     Friend WithEvents ButDelete As System.Windows.Forms.Button
-    Friend WithEvents tonQuit As System.Windows.Forms.Button
+    Friend WithEvents ButQuit As System.Windows.Forms.Button
     Friend WithEvents CkAvailable As System.Windows.Forms.CheckBox
     Friend WithEvents cbCultureMedium As System.Windows.Forms.ComboBox
 
@@ -75,7 +75,7 @@ Partial Public Class FrFungal
         Me.ButAdd = New System.Windows.Forms.Button
         Me.ButUpdate = New System.Windows.Forms.Button
         Me.ButDelete = New System.Windows.Forms.Button
-        Me.tonQuit = New System.Windows.Forms.Button
+        Me.ButQuit = New System.Windows.Forms.Button
         Me.cbCultureMedium = New System.Windows.Forms.ComboBox
         CType(Me.DataGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -299,13 +299,13 @@ Partial Public Class FrFungal
         Me.ButDelete.TabIndex = 28
         Me.ButDelete.Text = "Delete"
         '
-        'tonQuit
+        'ButQuit
         '
-        Me.tonQuit.Location = New System.Drawing.Point(552, 425)
-        Me.tonQuit.Name = "tonQuit"
-        Me.tonQuit.Size = New System.Drawing.Size(136, 48)
-        Me.tonQuit.TabIndex = 29
-        Me.tonQuit.Text = "Quit"
+        Me.ButQuit.Location = New System.Drawing.Point(552, 425)
+        Me.ButQuit.Name = "ButQuit"
+        Me.ButQuit.Size = New System.Drawing.Size(136, 48)
+        Me.ButQuit.TabIndex = 29
+        Me.ButQuit.Text = "Quit"
         '
         'cbCultureMedium
         '
@@ -320,7 +320,7 @@ Partial Public Class FrFungal
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(696, 494)
         Me.Controls.Add(Me.cbCultureMedium)
-        Me.Controls.Add(Me.tonQuit)
+        Me.Controls.Add(Me.ButQuit)
         Me.Controls.Add(Me.ButDelete)
         Me.Controls.Add(Me.ButUpdate)
         Me.Controls.Add(Me.ButAdd)

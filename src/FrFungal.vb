@@ -111,7 +111,7 @@ Public Class FrFungal
         Loop
     End Sub
 
-    Private Sub tonQuit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tonQuit.Click
+    Private Sub ButQuit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButQuit.Click
         ' The form is hidden rather than closed, so its instance and field contents remain. Load
         ' runs only before the first showing, so the grid is not reloaded when the form is shown
         ' again.

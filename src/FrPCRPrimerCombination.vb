@@ -13,16 +13,16 @@ Public Class FrPCRPrimerCombination
 
     Private Sub FrPCRPrimerCombination_Load(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim tBar As New ToolTip()
-        With tBar
+        Dim myToolTip As New ToolTip()
+        With myToolTip
             .AutoPopDelay = 5000
             .InitialDelay = 1000
             .ReshowDelay = 500
             .ShowAlways = True
         End With
         ' set tooltip
-        With tBar
-            tBar.SetToolTip(Label1, "Forward primer comes from the Primer_Sequences table")
+        With myToolTip
+            myToolTip.SetToolTip(Label1, "Forward primer comes from the Primer_Sequences table")
         End With
 
         Load_PCRPrimerCombination()
@@ -143,17 +143,17 @@ Public Class FrPCRPrimerCombination
             s = "INSERT INTO PCRprimer_Combinations (ForwardPrimer,ReversePrimer,Target,AnnealingTemp,ExpectedFragmentSize) " _
                   & "  VALUES (?,?,?,?,?)"
             ' Create a connection
-            Dim myCommand As OleDb.OleDbConnection
+            Dim MyConn As OleDb.OleDbConnection
             Dim strSQL As String
 
             ' Populate our SQL string with an INSERT statement
             strSQL = s
 
             ' Create a new connection object with our connectin string
-            myCommand = New OleDb.OleDbConnection(strConn)
+            MyConn = New OleDb.OleDbConnection(strConn)
 
             ' Create a new command object, passing our SQL and connection object
-            Dim objCmd As New OleDb.OleDbCommand(strSQL, myCommand)
+            Dim objCmd As New OleDb.OleDbCommand(strSQL, MyConn)
             ' The order here must follow the column list of the INSERT, because the ? markers are
             ' bound by position.
             objCmd.Parameters.AddWithValue("@ForwardPrimer", cbForward.Text)
@@ -163,15 +163,15 @@ Public Class FrPCRPrimerCombination
             objCmd.Parameters.AddWithValue("@ExpectedFragmentSize", CInt(TxExpectedFragmentSize.Text))
 
             ' Open the connection
-            myCommand.Open()
+            MyConn.Open()
 
             ' Associate the command object with our connection
-            objCmd.Connection = myCommand
+            objCmd.Connection = MyConn
 
             ' Execute our SQL
             objCmd.ExecuteNonQuery()
             If ReportError() Then
-                myCommand.Close()
+                MyConn.Close()
                 Exit Sub
             End If
 
@@ -188,7 +188,7 @@ Public Class FrPCRPrimerCombination
             DataConnection.ConnectionString = strConn
 
             ' Now create a new data adapter
-            myDataAdapter = New OleDb.OleDbDataAdapter("Select ForwardPrimer,ReversePrimer,Target,AnnealingTemp,ExpectedFragmentSize FROM PCRprimer_Combinations", myCommand)
+            myDataAdapter = New OleDb.OleDbDataAdapter("Select ForwardPrimer,ReversePrimer,Target,AnnealingTemp,ExpectedFragmentSize FROM PCRprimer_Combinations", MyConn)
             ' to build the contents of a data grid.  As with a connection object
             ' we create a new dataset object and we'll call it myDataSet
             myDataSet = New DataSet()
@@ -209,7 +209,7 @@ Public Class FrPCRPrimerCombination
 
             myDataAdapter.Dispose()
             myDataSet.Dispose()
-            myCommand.Close()
+            MyConn.Close()
             ' Another Update would store the same combination again, so it waits for Add or a row.
             ButUpdate.Enabled = False
         End If

@@ -111,7 +111,7 @@ Public Class FrTissue
     Private Sub DataGrid1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Click
 
         Dim recordNo As Integer
-        Dim i As Boolean = False
+        Dim found As Boolean = False
         recordNo = 0
 
         '   TissueID, Description,Column1,Row, Available,BoxName,Location,DateCollected,Type,SpeciesCode,Species,Genus,Variety,Authority,CollectedBy,Treatment,Tissue,CultivationMethod ,Comments 
@@ -133,8 +133,8 @@ Public Class FrTissue
         ' source and member.
         Dim rowCount As Integer = CType(BindingContext(DataGrid1.DataSource, DataGrid1.DataMember), CurrencyManager).Count
 
-        ' Only the first selected row is loaded, because i stops the scan once a match is found.
-        While Not i And recordNo < rowCount
+        ' Only the first selected row is loaded, because found stops the scan at the first match.
+        While Not found And recordNo < rowCount
             If DataGrid1.IsSelected(recordNo) = True Then
                 ' ID is a String, so the grid value is converted to Integer and then stored as
                 ' text. It is converted back with CInt when the record is updated or deleted.
@@ -170,7 +170,7 @@ Public Class FrTissue
                 Mode = 1
                 ButUpdate.Enabled = True
                 ButDelete.Enabled = True
-                i = True
+                found = True
             End If
 
             recordNo = recordNo + 1

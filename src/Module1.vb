@@ -212,15 +212,15 @@ NextEntry:
         Dim File As String
         File = Dir(path & SearchStr, 39)
         Dim cmd As OleDb.OleDbCommand
-        Dim FileID, Myquery As String
+        Dim FileFormat, Myquery As String
         Dim FileSize As Long
         Do While Len(File) <> 0
             FindFiles = FindFiles + FileLen(path & File)
             FileSize = FileLen(path & File)
             FileCount = FileCount + 1
-            FileID = ""
+            FileFormat = ""
             ' The date is sent as its text, whose first characters frLoadseqfile's day search compares.
-            Myquery = "INSERT INTO Sequences(FileName,TissueID,FileFormat,DateCreated,FilePath) VALUES (?,0,'" & FileID & "',?,?);"
+            Myquery = "INSERT INTO Sequences(FileName,TissueID,FileFormat,DateCreated,FilePath) VALUES (?,0,'" & FileFormat & "',?,?);"
             cmd = New OleDb.OleDbCommand(Myquery)
             cmd.Parameters.Add(New OleDb.OleDbParameter("?", File))
             cmd.Parameters.Add(New OleDb.OleDbParameter("?", CStr(FileDateTime(path & File))))

@@ -139,11 +139,11 @@ Public Class FrGenomicDNA
         On Error Resume Next
         OpenConn()
         Dim strSQL As String
-        Dim strName As String
+        Dim strTissueID As String
         Dim lID As Integer
         If Mode = 0 Then 'Add mode
-            strName = getID("tissues", "tissueID", "Description", Me.cbTissue.Text)
-            If Len(strName) > 0 Then lID = strName
+            strTissueID = getID("tissues", "tissueID", "Description", Me.cbTissue.Text)
+            If Len(strTissueID) > 0 Then lID = strTissueID
 
             ' OleDb binds each ? by position, not by name. The AddWithValue calls below must
             ' follow this column list exactly.
@@ -159,7 +159,7 @@ Public Class FrGenomicDNA
             cmd.Parameters.AddWithValue("@Row", TxRow.Text)
             cmd.Parameters.AddWithValue("@Available", ckAvailable.Checked)
             cmd.Parameters.AddWithValue("@Location", TxLocation.Text)
-            cmd.Parameters.AddWithValue("@TissueID", CInt(strName))
+            cmd.Parameters.AddWithValue("@TissueID", CInt(strTissueID))
             cmd.Parameters.AddWithValue("@Description", TxDescription.Text)
             cmd.Parameters.AddWithValue("@Source", TxSource.Text)
             cmd.Parameters.AddWithValue("@nguLDNA", TxnguLDNA.Text)
@@ -192,8 +192,8 @@ Public Class FrGenomicDNA
             ButUpdate.Enabled = False
         End If
         If Mode = 1 Then 'Edit or Update mode
-            strName = getID("tissues", "tissueID", "Description", Me.cbTissue.Text)
-            If Len(strName) > 0 Then lID = strName
+            strTissueID = getID("tissues", "tissueID", "Description", Me.cbTissue.Text)
+            If Len(strTissueID) > 0 Then lID = strTissueID
 
             ' The parameter order must match the SET list. ID is an Integer, so only digits are
             ' appended to the WHERE clause.
@@ -222,7 +222,7 @@ Public Class FrGenomicDNA
             cmd.Parameters.AddWithValue("@Row", TxRow.Text)
             cmd.Parameters.AddWithValue("@Available", ckAvailable.Checked)
             cmd.Parameters.AddWithValue("@Location", TxLocation.Text)
-            cmd.Parameters.AddWithValue("@TissueID", CInt(strName))
+            cmd.Parameters.AddWithValue("@TissueID", CInt(strTissueID))
             cmd.Parameters.AddWithValue("@Description", TxDescription.Text)
             cmd.Parameters.AddWithValue("@Source", TxSource.Text)
             cmd.Parameters.AddWithValue("@nguLDNA", TxnguLDNA.Text)
