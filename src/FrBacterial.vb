@@ -56,9 +56,7 @@ Public Class FrBacterial
         ' grid could not be filled.
         On Error Resume Next
 
-        Dim strConn As String
         Init()
-        strConn = Module1.strConn
         Dim BacterialConnection As New OleDb.OleDbConnection()
         BacterialConnection.ConnectionString = strConn
         Dim MyDataSet1 As New DataSet()
@@ -118,11 +116,8 @@ Public Class FrBacterial
             If ReportError() Then Exit Sub
             cmd_add.Dispose()
             Init()
-            Dim RefreshConnection As OleDb.OleDbConnection
             Dim MyDataSet1 As DataSet
             Dim myOleDbDataAdapter As OleDb.OleDbDataAdapter
-            RefreshConnection = New OleDb.OleDbConnection()
-            RefreshConnection.ConnectionString = strConn
 
             MyDataSet1 = New DataSet()
             ' The whole table is read again so the inserted row appears in the grid.
@@ -134,7 +129,6 @@ Public Class FrBacterial
             DataGrid1.Refresh()
             myOleDbDataAdapter.Dispose()
             MyDataSet1.Dispose()
-            RefreshConnection.Close()
             ' Another Update would store the same strain again, so it waits for Add or a grid row.
             ButUpdate.Enabled = False
         End If
@@ -381,8 +375,7 @@ Public Class FrBacterial
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Cancel leaves the path as it is.
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
-        Dim result As String = OpenFileDialog1.FileName
-        Tximagepath.Text = Trim(result)
+        Tximagepath.Text = Trim(OpenFileDialog1.FileName)
     End Sub
 
 End Class

@@ -159,9 +159,6 @@ Public Class FrClones
             If ReportError() Then Exit Sub
             cmd.Dispose()
             Init()
-            Dim cn As System.Data.OleDb.OleDbConnection
-            cn = New System.Data.OleDb.OleDbConnection
-            cn.ConnectionString = strConn
             Dim da3 As New OleDb.OleDbDataAdapter("Select * FROM CLONE", myConnection)
             Dim ds3 As New DataSet
             da3.Fill(ds3, "CLONE")
@@ -171,7 +168,6 @@ Public Class FrClones
             DataGrid1.Refresh()
             da3.Dispose()
             ds3.Dispose()
-            cn.Close()
             ' Another Update would store the same clone again, so it waits for Add or a grid row.
             ButUpdate.Enabled = False
         End If

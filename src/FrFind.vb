@@ -38,11 +38,9 @@ Public Class FrFind
         ' continues with the next statement; a failed search is reported and the box keeps its
         ' text. Init above still raises errors normally.
         On Error Resume Next
-        Dim strS As String
-        strS = strConn
 
         Dim Conn As New OleDbConnection()
-        Conn.ConnectionString = strS
+        Conn.ConnectionString = strConn
 
         Dim strT As String
         ' Only one branch can match, since each compares cbType.Text to a different exact string.
@@ -122,11 +120,9 @@ Public Class FrFind
     Private Sub Search()
         Call Init()
         On Error Resume Next
-        Dim strS As String
-        strS = strConn
 
         Dim Conn As New OleDbConnection()
-        Conn.ConnectionString = strS
+        Conn.ConnectionString = strConn
 
         Dim strT As String
         If cbType.Text = "Tissue" Then

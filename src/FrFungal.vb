@@ -23,12 +23,10 @@ Public Class FrFungal
     Private Sub Load_Fungal()
         On Error Resume Next
 
-        Dim mySqL As String
         Init()
 
-        mySqL = strConn
         Dim myConnection As New OleDb.OleDbConnection
-        myConnection.ConnectionString = mySqL
+        myConnection.ConnectionString = strConn
 
         Dim DataAdapter1 As New System.Data.OleDb.OleDbDataAdapter("Select ID,Available,DateIsolate,Genus,Species,CultureMedium,FreezeDriedStocks,GlycerolStocks,DriedAgarStocks,MacroscopicAppearance,MicroscopicCharacters,Comments from Fungal_Isolates", myConnection)
 
@@ -218,9 +216,6 @@ Public Class FrFungal
             oCmd.Dispose()
             Init() ' Refresh Database Connection
 
-            Dim conFungal As New OleDb.OleDbConnection
-            conFungal.ConnectionString = strConn
-
 
             Dim DataAdapter1 As New OleDb.OleDbDataAdapter("Select ID,Available,DateIsolate,Genus,Species,CultureMedium,FreezeDriedStocks,GlycerolStocks,DriedAgarStocks,MacroscopicAppearance,MicroscopicCharacters,Comments from Fungal_Isolates", myConnection)
             Dim DB As New DataSet()
@@ -232,7 +227,6 @@ Public Class FrFungal
             DataGrid1.Refresh()
             DataAdapter1.Dispose()
             DB.Dispose()
-            conFungal.Close()
             ' Another Update would store the same isolate again, so it waits for Add or a grid row.
             ButUpdate.Enabled = False
         End If

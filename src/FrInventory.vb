@@ -24,9 +24,8 @@ Partial Public Class FrInventory
     Private Sub Load_FrInventory()
         On Error Resume Next
         Init()
-        Dim lstrConn = strConn
         Dim myConnection As New OleDb.OleDbConnection
-        myConnection.ConnectionString = lstrConn
+        myConnection.ConnectionString = strConn
         Dim myDataAdapter As New OleDb.OleDbDataAdapter("Select OrderNum,PrimerID,Company, MonthPurchased, YearPurchased, Purification, Length,TM FROM Primer_Inventory", myConnection)
 
         Dim myDataSet As New DataSet
@@ -219,8 +218,6 @@ Partial Public Class FrInventory
 
             Init()
 
-            Dim lConnection As New OleDb.OleDbConnection
-            lConnection.ConnectionString = strConn
             Dim myDataAdapter As New OleDb.OleDbDataAdapter("Select OrderNum,PrimerID,Company, MonthPurchased, YearPurchased, Purification, Length,TM FROM Primer_Inventory", myConnection)
             Dim myDataSet As New DataSet
 
@@ -232,7 +229,6 @@ Partial Public Class FrInventory
             myDataAdapter.Dispose()
             myDataSet.Dispose()
 
-            lConnection.Close()
             ' Another Update would store the same order again, so it waits for Add or a grid row.
             ButUpdate.Enabled = False
 

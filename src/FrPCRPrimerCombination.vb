@@ -144,16 +144,12 @@ Public Class FrPCRPrimerCombination
                   & "  VALUES (?,?,?,?,?)"
             ' Create a connection
             Dim MyConn As OleDb.OleDbConnection
-            Dim strSQL As String
-
-            ' Populate our SQL string with an INSERT statement
-            strSQL = s
 
             ' Create a new connection object with our connectin string
             MyConn = New OleDb.OleDbConnection(strConn)
 
             ' Create a new command object, passing our SQL and connection object
-            Dim objCmd As New OleDb.OleDbCommand(strSQL, MyConn)
+            Dim objCmd As New OleDb.OleDbCommand(s, MyConn)
             ' The order here must follow the column list of the INSERT, because the ? markers are
             ' bound by position.
             objCmd.Parameters.AddWithValue("@ForwardPrimer", cbForward.Text)
@@ -179,13 +175,7 @@ Public Class FrPCRPrimerCombination
             objCmd.Dispose()
 
             ' Refresh the DataGrid so our added record will be shown
-            ' We must create a new connection
             Init()
-            Dim DataConnection As OleDb.OleDbConnection
-            DataConnection = New OleDb.OleDbConnection()
-
-            ' Set the connection string property of the connection object
-            DataConnection.ConnectionString = strConn
 
             ' Now create a new data adapter
             myDataAdapter = New OleDb.OleDbDataAdapter("Select ForwardPrimer,ReversePrimer,Target,AnnealingTemp,ExpectedFragmentSize FROM PCRprimer_Combinations", MyConn)

@@ -103,7 +103,6 @@ Partial Class FrPrimerSeq
         Dim MyAdapter3 As OleDbDataAdapter
         Dim DTSet3 As DataSet
         Dim MyCommand3 As OleDbCommand
-        Dim MyConnection3 As OleDbConnection
         Dim MyCommand2 As OleDbCommand
 
         OpenConn()
@@ -126,8 +125,6 @@ Partial Class FrPrimerSeq
             If ReportError() Then Exit Sub
             MyCommand3.Dispose()
             Init()
-            MyConnection3 = New OleDbConnection
-            MyConnection3.ConnectionString = strConn
             MyAdapter3 = New OleDbDataAdapter("Select PrimerID,[5' to 3' sequence], Reference from primer_sequences", myConnection)
             DTSet3 = New DataSet
             MyAdapter3.Fill(DTSet3, "Primer_sequences")
@@ -137,7 +134,6 @@ Partial Class FrPrimerSeq
             DataGrid1.Refresh()
             MyAdapter3.Dispose()
             DTSet3.Dispose()
-            MyConnection3.Close()
             ' Another Update would store the same primer again, so it waits for Add or a grid row.
             ButUpdate.Enabled = False
         End If

@@ -38,11 +38,9 @@ Public Class FrTissue
     Private Sub Load_Tissue()
 
         Init()
-        Dim strConn1 As String
-        strConn1 = strConn
         '  Create a DataAdapter object.
         Dim myOleDbConnection As New OleDbConnection
-        myOleDbConnection.ConnectionString = strConn1
+        myOleDbConnection.ConnectionString = strConn
 
         Dim selectString As String
         selectString = "SELECT TissueID,Description,Column1,Row,Available  ,BoxName,Location,DateCollected,Type,SpeciesCode,Species,Genus,Variety  ,Authority, CollectedBy, Treatment, Tissue, CultivationMethod, GPS_Unit,X_GPS, Y_GPS, Z_GPS,Datum,Accuracy,estimatedAmount,  Comments FROM Tissues ORDER BY TissueID"
@@ -358,8 +356,6 @@ Public Class FrTissue
             myCommand1.Dispose()
             '   Refresh the grid to reflect the addition of the new record
             Init()
-            Dim myConnection2 As New OleDbConnection
-            myConnection2.ConnectionString = strConn
             myOleDbDataAdapter = New OleDbDataAdapter("Select * FROM Tissues ORDER BY TissueID", myConnection1)
             myDataSet = New DataSet
             myOleDbDataAdapter.Fill(myDataSet, "Tissues")

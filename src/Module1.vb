@@ -110,17 +110,12 @@ Module Module1
         On Error Resume Next
 
         Init()
-        Dim strConn As String
-        strConn = Module1.strConn
 
         Dim dbConnection As New OleDb.OleDbConnection
 
         dbConnection.ConnectionString = strConn
 
-        Dim query As String
         'create a query that checks the user table for a matching username and password.
-        query = "SELECT username,password,right FROM User WHERE username=? AND password =?"
-
         Dim dbComm As New OleDb.OleDbDataAdapter("SELECT username,password,right FROM User WHERE username=? AND password =?", dbConnection)
         dbComm.SelectCommand.Parameters.Add(New OleDb.OleDbParameter("?", user))
         dbComm.SelectCommand.Parameters.Add(New OleDb.OleDbParameter("?", pass))
@@ -213,10 +208,8 @@ NextEntry:
         File = Dir(path & SearchStr, 39)
         Dim cmd As OleDb.OleDbCommand
         Dim FileFormat, Myquery As String
-        Dim FileSize As Long
         Do While Len(File) <> 0
             FindFiles = FindFiles + FileLen(path & File)
-            FileSize = FileLen(path & File)
             FileCount = FileCount + 1
             FileFormat = ""
             ' The date is sent as its text, whose first characters frLoadseqfile's day search compares.

@@ -28,9 +28,8 @@ Public Class FrGenomicDNA
         Dim da As OleDbDataAdapter
         Dim strSQL, varSQL As String
         Call Init()
-        Dim cs As String = strConn
         Dim objDC As New OleDbConnection
-        objDC.ConnectionString = cs
+        objDC.ConnectionString = strConn
         varSQL$ = "SELECT ID,BoxName,Column1,Row, Available, " & _
             "  Location,TissueID,Description,Source,[ng/uLDNA],[260/280ratio],[230/260ratio], " & _
             "  EstimatedVolume, DateIsolate, Comments, KitUsed FROM GenomicDNA_Stocks ORDER BY ID"
@@ -76,7 +75,6 @@ Public Class FrGenomicDNA
     Private Sub DataGrid1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Click
         Dim i As Integer
         Dim flag As Boolean
-        Dim name As String
         Dim rowCount As Integer
         flag = False
         Call Flush()
@@ -104,8 +102,7 @@ Public Class FrGenomicDNA
                 TxLocation.Text = DataGrid1.Item(i, 5)
                 ' The grid stores the tissue ID, but the combo box shows descriptions, so the ID
                 ' is turned into its description here. getID turns it back on save.
-                name = getName("tissues", "tissueID", "Description", DataGrid1.Item(i, 6))
-                cbTissue.Text = name
+                cbTissue.Text = getName("tissues", "tissueID", "Description", DataGrid1.Item(i, 6))
                 TxDescription.Text = DataGrid1.Item(i, 7)
                 TxSource.Text = DataGrid1.Item(i, 8)
                 TxnguLDNA.Text = DataGrid1.Item(i, 9)
@@ -140,10 +137,8 @@ Public Class FrGenomicDNA
         OpenConn()
         Dim strSQL As String
         Dim strTissueID As String
-        Dim lID As Integer
         If Mode = 0 Then 'Add mode
             strTissueID = getID("tissues", "tissueID", "Description", Me.cbTissue.Text)
-            If Len(strTissueID) > 0 Then lID = strTissueID
 
             ' OleDb binds each ? by position, not by name. The AddWithValue calls below must
             ' follow this column list exactly.
@@ -177,8 +172,6 @@ Public Class FrGenomicDNA
             ' The grid is filled from a fresh query so the database-assigned ID of the new row
             ' shows up. Update then waits for Add or a grid row, so the record is not added twice.
             Init()
-            Dim objDC As New OleDbConnection
-            objDC.ConnectionString = strConn
             Dim da As New OleDbDataAdapter("Select * FROM GenomicDNA_Stocks ORDER BY ID", myConnection)
             Dim ds As New DataSet
             da.Fill(ds, "GenomicDNA_Stocks")
@@ -188,12 +181,10 @@ Public Class FrGenomicDNA
             DataGrid1.Refresh()
             da.Dispose()
             ds.Dispose()
-            objDC.Close()
             ButUpdate.Enabled = False
         End If
         If Mode = 1 Then 'Edit or Update mode
             strTissueID = getID("tissues", "tissueID", "Description", Me.cbTissue.Text)
-            If Len(strTissueID) > 0 Then lID = strTissueID
 
             ' The parameter order must match the SET list. ID is an Integer, so only digits are
             ' appended to the WHERE clause.

@@ -34,14 +34,13 @@ Public Class frLoadseqfile
         On Error Resume Next
         Dim adoDataAdapter As OleDbDataAdapter
         Dim adoDataSet As DataSet
-        Dim SQLstring, strConnection As String
+        Dim SQLstring As String
 
         ' Load sequence file name to cbListFile
         Init()
-        strConnection = strConn
 
         Dim myConnection As New OleDbConnection
-        myConnection.ConnectionString = strConnection
+        myConnection.ConnectionString = strConn
 
         ' TissueID 0 marks a file not yet given to a tissue. Only the first ten characters of
         ' DateCreated are compared, so they must be written in the same format as DateSearch.
@@ -96,7 +95,6 @@ Public Class frLoadseqfile
     End Sub
     Private Sub Load_DataGrid()
         On Error Resume Next
-        Dim strConnection As String
         Dim myConnection As OleDbConnection
         Dim SQLstring As String
         Dim strID As String
@@ -114,10 +112,9 @@ Public Class frLoadseqfile
         End If
         SQLstring = ("SELECT FileName FROM Sequences WHERE TissueID= " + CStr(ID))
         Init()
-        strConnection = strConn
 
         myConnection = New OleDbConnection
-        myConnection.ConnectionString = strConnection
+        myConnection.ConnectionString = strConn
 
         adoDataAdapter = New OleDbDataAdapter(SQLstring, myConnection)
         adoDataSet = New DataSet
@@ -134,7 +131,6 @@ Public Class frLoadseqfile
     Private Sub ButRemoveFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButRemoveFile.Click
         Dim SQLstring As String
         Dim mycommand As OleDbCommand
-        Dim strConnection As String
 
         ' Setting TissueID back to 0 returns the file to the unassigned list that
         ' Load_SequenceFile queries.
@@ -158,7 +154,6 @@ Public Class frLoadseqfile
         Dim i As Integer
         Dim count As Integer
         Dim path, myFiles As String
-        Dim num As Long
 
         List1.Items.Clear()
         path = Trim(TxSearch.Text)
@@ -171,7 +166,7 @@ Public Class frLoadseqfile
         End If
 
         myFiles = Text2.Text
-        num = FindFiles((path), myFiles, i, count, List1)
+        FindFiles(path, myFiles, i, count, List1)
         If Not ReportError() Then MsgBox("Loading sequence files into the Database... done!")
         List1.Visible = False
     End Sub
@@ -185,7 +180,7 @@ Public Class frLoadseqfile
         On Error Resume Next
         Dim adoDataAdapter As OleDbDataAdapter
         Dim adoDataSet As DataSet
-        Dim SQLstring, strConnection As String
+        Dim SQLstring As String
         Dim strID As String
         Dim myConnection As OleDbConnection
 
@@ -200,10 +195,9 @@ Public Class frLoadseqfile
         ' Same query as Load_DataGrid; keep the two in step.
         SQLstring = ("SELECT FileName FROM Sequences WHERE TissueID= " + CStr(ID))
         Init()
-        strConnection = strConn
 
         myConnection = New OleDbConnection
-        myConnection.ConnectionString = strConnection
+        myConnection.ConnectionString = strConn
 
         adoDataAdapter = New OleDbDataAdapter(SQLstring, myConnection)
         adoDataSet = New DataSet

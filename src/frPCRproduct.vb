@@ -41,9 +41,7 @@ Public Class frPCRproduct
         Dim strSQL As String
 
         'Open DB
-        Dim strConn As String
         Init()
-        strConn = Module1.strConn
 
         Dim conn As New System.Data.OleDb.OleDbConnection
         conn.ConnectionString = strConn
@@ -112,7 +110,6 @@ Public Class frPCRproduct
 
 		Dim flag As Boolean = False
 		Dim i As Integer
-		Dim strTissue As String
 
         Flush()
         ' Add mode until a selected row is found: a click on a cell alone selects no row and leaves
@@ -150,9 +147,7 @@ Public Class frPCRproduct
 
                 ' Column 16 holds the TissueID. It is turned back into the tissue description for
                 ' cbTissue.
-                strTissue = getName("tissues", "tissueID", "Description", CStr(DataGrid1.Item(i, 16)))
-
-                cbTissue.Text = strTissue
+                cbTissue.Text = getName("tissues", "tissueID", "Description", CStr(DataGrid1.Item(i, 16)))
                 ' Set after the tissue, whose change lists that tissue's files in this box.
                 CbSeqDataFile.Text = CStr(DataGrid1.Item(i, 8))
 
@@ -179,7 +174,6 @@ Public Class frPCRproduct
 
         Dim strTissueID As String
         Dim strSQL1 As String
-        Dim strConn As String
         Dim cn As OleDbConnection
         Dim da As OleDbDataAdapter
         Dim ds As DataSet
@@ -198,7 +192,6 @@ Public Class frPCRproduct
         " WHERE TissueID= " & TissueID
 
         Init()
-        strConn = Module1.strConn
 
         cn = New System.Data.OleDb.OleDbConnection
         cn.ConnectionString = strConn
@@ -263,8 +256,6 @@ Public Class frPCRproduct
             insertCMD.Dispose()
 
             Init()
-            Dim conn As New System.Data.OleDb.OleDbConnection
-            conn.ConnectionString = strConn
 
             Dim da As OleDbDataAdapter
             Dim dtTable As DataSet
@@ -283,7 +274,6 @@ Public Class frPCRproduct
             DataGrid1.Refresh()
             da.Dispose()
             dtTable.Dispose()
-            conn.Close()
             ' Another Update would store the same product again, so it waits for Add or a grid row.
             ButUpdate.Enabled = False
         End If
