@@ -103,7 +103,7 @@ Public Class FrClones
                 ID = DataGrid1(i, 0)
                 ' The grid holds the numeric productID; it is looked up to show the matching
                 ' description in the combo box.
-                CbPCRproduct.Text = getName("PCR_product", "productID", "Description", CStr(CInt(DataGrid1(i, 1))))
+                CbPCRproduct.Text = getName("PCR_product", "productID", "Description", CStr(DataGrid1(i, 1)))
                 ' ToString reads an empty (DBNull) cell as "", so no default that Flush put in a box
                 ' stays there to be saved as this clone's value.
                 TxVector.Text = DataGrid1(i, 2).ToString()
@@ -297,7 +297,7 @@ Public Class FrClones
 
         If iResult = MsgBoxResult.Yes Then
             ' ID is an Integer, so the concatenated text contains only digits.
-            strSQL = "DELETE FROM Clone WHERE cloneID=" & CStr(ID)
+            strSQL = "DELETE FROM Clone WHERE cloneID=" & ID
             OpenConn()
             Dim cmd As New OleDb.OleDbCommand(strSQL)
             cmd.Connection = myConnection

@@ -160,7 +160,7 @@ Public Class FrFungal
         ' ms, and takes 500 ms to move to another label.
         toolTip1.InitialDelay = 1000
         toolTip1.ReshowDelay = 500
-        ' Force the ToolTip text to be displayed whether Or Not the form Is active.
+        ' Force the ToolTip text to be displayed whether or not the form is active.
         toolTip1.ShowAlways = True
 
         ' Set up the ToolTip text for the Objects.

@@ -129,7 +129,7 @@ Public Class FrTissue
 
         ' The scan is bounded by the number of rows the grid's CurrencyManager holds for the same
         ' source and member.
-        Dim rowCount As Integer = CType(BindingContext(DataGrid1.DataSource, DataGrid1.DataMember), CurrencyManager).Count
+        Dim rowCount As Integer = BindingContext(DataGrid1.DataSource, DataGrid1.DataMember).Count
 
         ' Only the first selected row is loaded, because found stops the scan at the first match.
         While Not found And recordNo < rowCount

@@ -316,7 +316,7 @@ Public Class FrGenomicDNA
         ' moving between controls.
         toolTip1.InitialDelay = 1000
         toolTip1.ReshowDelay = 500
-        '' ** Force the ToolTip text to be displayed whether Or Not the form Is active.
+        '' ** Force the ToolTip text to be displayed whether or not the form is active.
         toolTip1.ShowAlways = True
         ' Tips are set on the labels, so the user hovers over a label rather than its box to see
         ' them.

@@ -429,7 +429,7 @@ Public Class frPCRproduct
 
         On Error Resume Next
         Dim response As MsgBoxResult
-        response = MsgBox("Do you  really want to delete the PCR product ID :" & CStr(ID) & " ?", _
+        response = MsgBox("Do you  really want to delete the PCR product ID :" & ID & " ?", _
                         vbYesNo + vbDefaultButton2 + vbCritical, "Delete Comfirmation")
         If response = vbYes Then
 
