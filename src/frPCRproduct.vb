@@ -151,7 +151,7 @@ Public Class frPCRproduct
                 ' Set after the tissue, whose change lists that tissue's files in this box.
                 CbSeqDataFile.Text = CStr(DataGrid1.Item(i, 8))
 
-				'############## BUTTONS ######################################"""
+				'############## BUTTONS ######################################
 				Mode = 1
 				ButUpdate.Enabled = True
 				ButDelete.Enabled = True
